@@ -3,6 +3,8 @@ Public Class clsGlobal
         Create = 0
         Edit
         [Select]
+        View
+        ShowOnly = [Select]
     End Enum
     Public Shared g_CurrentUser As STS.clsUser
     Public Shared g_intLogInResult As Integer

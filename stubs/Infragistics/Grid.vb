@@ -579,7 +579,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property Appearance() As Appearance
             Get
-                If m_appearance Is Nothing Then Appearance = New Appearance
+                If m_appearance Is Nothing Then Me.Appearance = New Appearance
                 Return m_appearance
             End Get
             Set(ByVal value As Appearance)

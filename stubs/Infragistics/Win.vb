@@ -101,7 +101,7 @@ Namespace Infragistics.Win.Misc
         Private m_appearance As Appearance
         Public Property Appearance() As Appearance
             Get
-                If m_appearance Is Nothing Then Appearance = New Appearance
+                If m_appearance Is Nothing Then Me.Appearance = New Appearance
                 Return m_appearance
             End Get
             Set(ByVal value As Appearance)
@@ -132,7 +132,7 @@ Namespace Infragistics.Win.UltraWinEditors
         Private m_appearance As Appearance
         Public Property Appearance() As Appearance
             Get
-                If m_appearance Is Nothing Then Appearance = New Appearance
+                If m_appearance Is Nothing Then Me.Appearance = New Appearance
                 Return m_appearance
             End Get
             Set(ByVal value As Appearance)

@@ -3,7 +3,7 @@
 # (in xvfb-run when there is no display); the stand-in stops when the program ends.
 set -euo pipefail
 cd "$(dirname "$0")"
-dotnet build STS.slnx -nologo -v q
+dotnet build STS.slnx -nologo -v q -clp:ErrorsOnly
 dotnet stubs/SqlServer/bin/Debug/SqlServer.dll --port 1433 --data stubs/SqlServer/data --schema src/Database/SampleTrackingSystem.sql &
 server=$!
 trap 'kill $server 2>/dev/null' EXIT

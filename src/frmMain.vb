@@ -234,12 +234,12 @@ Public Class frmMain
 #Region "Showing Child Form"
 
     ''' <summary>
-    ''' MdiParent is set before Parent so the child is placed inside the right panel of the split
-    ''' container instead of the MDI client area.
+    ''' The child is made a non-top-level form so it can be placed inside the right panel of the
+    ''' split container (Mono refuses a form with an MDI parent there).
     ''' </summary>
     Private Sub ShowChildForm(ByVal frmChild As Form)
-        'Setting child form as MDI Child and docking into SplitContainer1.Panel2 (right panel of SplitContainer1)
-        frmChild.MdiParent = Me
+        'Docking the child form into SplitContainer1.Panel2 (right panel of SplitContainer1)
+        frmChild.TopLevel = False
         frmChild.Parent = SplitContainer1.Panel2
         frmChild.Show()
     End Sub

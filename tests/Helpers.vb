@@ -48,10 +48,13 @@ Public Module Helpers
     ''' <summary>The next modal dialog gets this answer: a message box's button, or a file name for a file dialog.</summary>
     Public Sub Answer(ByVal buttonOrFile As String)
         Answers.Enqueue(Sub(dialog)
-                            Dim box = Find(Of ComboBox)(dialog, Function(c) True)
-                            If box IsNot Nothing AndAlso dialog.GetType().Name.Contains("File") Then box.Text = buttonOrFile
-                            Dim button = Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = If(box Is Nothing, buttonOrFile, b.Text.Replace("&", "")) AndAlso (box Is Nothing OrElse b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save"))
-                            button.PerformClick()
+                            Dim fileButton = Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = "Open" OrElse b.Text.Replace("&", "") = "Save")
+                            If fileButton IsNot Nothing Then
+                                Find(Of ComboBox)(dialog, Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = buttonOrFile
+                                fileButton.PerformClick()
+                            Else
+                                Find(Of Button)(dialog, Function(b) b.Text.Replace("&", "") = buttonOrFile).PerformClick()
+                            End If
                         End Sub)
     End Sub
 
@@ -65,11 +68,16 @@ Public Module Helpers
                 Seen.Add(f)
                 Dim text = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
                 If f.GetType().Name = "MessageBoxForm" Then Messages.Add(f.Text & ": " & CStr(text))
-                If Answers.Count > 0 Then
-                    Answers.Dequeue()(f)
-                ElseIf f.GetType().Name = "MessageBoxForm" Then
-                    Find(Of Button)(f, Function(b) True).PerformClick()
-                End If
+                Try
+                    If Answers.Count > 0 Then
+                        Answers.Dequeue()(f)
+                    Else
+                        Find(Of Button)(f, Function(b) True).PerformClick()
+                    End If
+                Catch ex As Exception
+                    Messages.Add("Dialog not answered: " & ex.Message)
+                    f.Close()
+                End Try
             End If
         Next
     End Sub
@@ -99,6 +107,6 @@ Public Module Helpers
     End Sub
 
     Public Sub Equal(ByVal expected As Object, ByVal actual As Object, ByVal what As String)
-        If Not Object.Equals(expected, actual) Then Throw New Exception(what & ": expected <" & CStr(expected) & "> but was <" & CStr(actual) & ">")
+        If Not Object.Equals(expected, actual) Then Throw New Exception(String.Format("{0}: expected <{1}> but was <{2}>", what, expected, actual))
     End Sub
 End Module

@@ -8,7 +8,7 @@ Public Module TestRunner
         Dim passed = 0, failed = 0
         For Each type In GetType(TestRunner).Assembly.GetTypes().Where(Function(t) t.Name.EndsWith("Tests")).OrderBy(Function(t) t.Name)
             For Each method In type.GetMethods(BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly).OrderBy(Function(m) m.MetadataToken)
-                If args.Length > 0 AndAlso Not method.Name.Contains(args(0)) Then Continue For
+                If args.Length > 0 AndAlso Not (type.Name & "." & method.Name).Contains(args(0)) Then Continue For
                 Try
                     Helpers.Reset()
                     method.Invoke(Activator.CreateInstance(type), Nothing)

@@ -3,7 +3,7 @@
 # Mono and Xvfb, and stops the stand-in.
 set -euo pipefail
 cd "$(dirname "$0")/.."
-dotnet build STS.slnx -nologo -v q
+dotnet build STS.slnx -nologo -v q -clp:ErrorsOnly
 data=$(mktemp -d)
 dotnet stubs/SqlServer/bin/Debug/SqlServer.dll --port 1433 --data "$data" --schema src/Database/SampleTrackingSystem.sql &
 server=$!

@@ -94,11 +94,14 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Friend ReadOnly Panel As New Panel
         Friend Bar As UltraExplorerBar
         Private m_expanded As Boolean = True
+        Private m_selected As Boolean
         Public ReadOnly Property Items As New ItemsCollection
         Public Property Key As String
-        Public Property Selected As Boolean
         Public Sub New()
             Items.Group = Me
+            AddHandler Header.Click, Sub(s, e)
+                                         If Bar?.Style = UltraExplorerBarStyle.Listbar Then Selected = True Else Expanded = Not Expanded
+                                     End Sub
             Header.Dock = DockStyle.Top
             Header.Font = New Font(Header.Font, FontStyle.Bold)
             Panel.Dock = DockStyle.Top
@@ -117,7 +120,22 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             End Get
             Set(ByVal value As Boolean)
                 m_expanded = value
-                Panel.Visible = value
+                Bar?.ShowItems()
+            End Set
+        End Property
+        ''' <summary>The selected group is the active one; in a list bar only its items show.</summary>
+        Public Property Selected() As Boolean
+            Get
+                Return m_selected
+            End Get
+            Set(ByVal value As Boolean)
+                If value AndAlso Bar IsNot Nothing Then
+                    For Each g In Bar.Groups
+                        g.m_selected = False
+                    Next
+                End If
+                m_selected = value
+                Bar?.ShowItems()
             End Set
         End Property
     End Class
@@ -176,6 +194,14 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             Controls.SetChildIndex(g.Header, 0)
             Controls.SetChildIndex(g.Panel, 0)
             g.Panel.Height = g.Items.Count * 24
+            ShowItems()
+        End Sub
+
+        Friend Sub ShowItems()
+            Dim active = If(Groups.FirstOrDefault(Function(g) g.Selected), Groups.FirstOrDefault())
+            For Each g In Groups
+                g.Panel.Visible = If(Style = UltraExplorerBarStyle.Listbar, g Is active, g.Expanded)
+            Next
         End Sub
 
         Friend Sub ClickItem(ByVal item As UltraExplorerBarItem)

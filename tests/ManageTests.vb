@@ -1,0 +1,88 @@
+Public Class ManageTests
+    Private main As frmMain
+
+    Private Function Open(Of T As Form)(ByVal item As String) As T
+        main = New frmMain
+        main.Show()
+        main.uxplerMenu.Groups.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup).First(Function(g) g.Items.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem).Any(Function(i) i.Text = item)).Selected = True
+        ClickItem(main.uxplerMenu, item)
+        Return Application.OpenForms.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused.</summary>
+    Public Sub ManageProjects()
+        Dim frm = Open(Of frmProject)("Manage Projects")
+        frm.utxtProjNo.Text = "P-1"
+        frm.utxtProjName.Text = "Alpha"
+        frm.uchkIsActive.Checked = True
+        frm.ubtnSave.PerformClick()
+        frm.utxtProjNo.Text = "P-1"
+        frm.utxtProjName.Text = "Again"
+        frm.uchkIsActive.Checked = True
+        frm.ubtnSave.PerformClick()
+        Equal(1, Sql("SELECT * FROM Project").Rows.Count, "projects after a duplicate")
+        frm.uchkSearchIsActive.Checked = True
+        frm.ubtnSearch.PerformClick()
+        Equal(1, frm.gridUserNav.Rows.Count, "active projects")
+        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        frm.UpdateMnuItm.PerformClick()
+        Equal("Alpha", frm.utxtProjName.Text, "name filled for edit")
+        frm.utxtProjName.Text = "Beta"
+        frm.ubtnSave.PerformClick()
+        Equal("Beta", Sql("SELECT ProjectName FROM Project").Rows(0)(0), "edited name")
+        Dim id = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
+        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), id, -1, "B", "N", Today, 1, True)
+        frm.ubtnSearch.PerformClick()
+        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(1, Sql("SELECT * FROM Project").Rows.Count, "a project in use is kept")
+        Sql("DELETE FROM Sample")
+        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(0, Sql("SELECT * FROM Project").Rows.Count, "deleted")
+    End Sub
+
+    ''' <summary>Job 17: add, search, edit, delete users; duplicates and users in use refused; "logged in as".</summary>
+    Public Sub ManageUsers()
+        Dim frm = Open(Of frmUser)("Manage Users")
+        Check(frm.ulblLogInAs.Text.Contains("Administrator"), "logged in as")
+        frm.utxtUserNo.Text = "2"
+        frm.utxtUserName.Text = "Ann"
+        frm.utxtPassword.Text = "pw"
+        frm.uchkIsActive.Checked = True
+        frm.ubtnSave.PerformClick()
+        frm.utxtUserNo.Text = "2"
+        frm.utxtUserName.Text = "Bob"
+        frm.utxtPassword.Text = "pw"
+        frm.uchkIsActive.Checked = True
+        frm.ubtnSave.PerformClick()
+        Equal(1, Sql("SELECT * FROM [User] WHERE UserNo = '2'").Rows.Count, "users numbered 2")
+        frm.utxtSearchUserName.Text = "ann"
+        frm.uchkSearchIsActive.Checked = True
+        frm.ubtnSearch.PerformClick()
+        Equal(1, frm.gridUserNav.Rows.Count, "found")
+        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        frm.UpdateMnuItm.PerformClick()
+        frm.utxtUserName.Text = "Anna"
+        frm.utxtPassword.Text = "pw2"
+        frm.ubtnSave.PerformClick()
+        Equal("Anna", Sql("SELECT UserName FROM [User] WHERE UserNo = '2'").Rows(0)(0), "edited")
+        frm.utxtSearchUserName.Text = ""
+        frm.ubtnSearch.PerformClick()
+        Dim admin = frm.gridUserNav.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("UserNo").Value.ToString() = "1")
+        Dim projectID = 0
+        clsDatabaseFunctions.ProjectInsert("P", "P", True)
+        projectID = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
+        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), projectID, -1, "B", "N", Today, 1, True)
+        frm.gridUserNav.ActiveRow = admin
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(1, Sql("SELECT * FROM [User] WHERE UserID = 1").Rows.Count, "a user in use is kept")
+        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("UserNo").Value.ToString() = "2")
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(0, Sql("SELECT * FROM [User] WHERE UserNo = '2'").Rows.Count, "deleted")
+    End Sub
+End Class

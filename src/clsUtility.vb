@@ -34,18 +34,28 @@ Public Class clsUtility
 
     Public Shared Function ReadFromExcel(ByVal strTextFileName As String) As DataSet
         Dim dsTemp As DataSet = Nothing
-        Dim adapter As System.Data.OleDb.OleDbDataAdapter
         Try
-            Dim oleConn As New OleDb.OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & strTextFileName & ";Extended Properties='Excel 8.0';")
-            ' Only the worksheet named Sheet1 is read, through the Jet provider for Excel 8.0
-            ' workbooks.
-            adapter = New OleDb.OleDbDataAdapter("select *  from [Sheet1$]", oleConn)
-            ' Fill names its first table "Table", so callers find the rows in the table of that
-            ' name.
-            adapter.TableMappings.Add("Table", "Table")
-            dsTemp = New DataSet()
-            adapter.Fill(dsTemp)
-            oleConn.Close()
+            Using stream As New FileStream(strTextFileName, FileMode.Open, FileAccess.Read)
+                ' Only the worksheet named Sheet1 is read, from an Excel 97-2003 workbook; its first
+                ' row holds the column names and every cell is read as the text it shows.
+                Dim sheet As NPOI.SS.UserModel.ISheet = New NPOI.HSSF.UserModel.HSSFWorkbook(stream).GetSheet("Sheet1")
+                Dim formatter As New NPOI.SS.UserModel.DataFormatter()
+                ' The table is named "Table", so callers find the rows in the table of that name.
+                Dim table As New DataTable("Table")
+                For Each cell As NPOI.SS.UserModel.ICell In sheet.GetRow(0)
+                    table.Columns.Add(formatter.FormatCellValue(cell))
+                Next
+                For i As Integer = 1 To sheet.LastRowNum
+                    If sheet.GetRow(i) Is Nothing Then Continue For
+                    Dim row As DataRow = table.NewRow()
+                    For c As Integer = 0 To table.Columns.Count - 1
+                        row(c) = formatter.FormatCellValue(sheet.GetRow(i).GetCell(c))
+                    Next
+                    table.Rows.Add(row)
+                Next
+                dsTemp = New DataSet()
+                dsTemp.Tables.Add(table)
+            End Using
         Catch ex As Exception
             WriteToLogFile("ReadFromExcel", ex.Message)
         End Try

@@ -22,6 +22,7 @@ Public Module Helpers
         STS.clsGlobal.g_CurrentUser = New STS.clsUser(1, "1", "Administrator", "admin", True)
         STS.clsGlobal.g_intLogInResult = 1
         STS.clsGlobal.g_objFormatArr.Clear()
+        STS.clsAppconfigSettings.RemoveSetting("LabelFormatList")
         Messages.Clear()
         Answers.Clear()
         DialogTimer.Start()

@@ -363,6 +363,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private m_dataMember As String = ""
         Private m_activeIndex As Integer = -1
         Private m_updating As Boolean
+        Private m_userSelecting As Boolean
         Friend View As DataView
         Friend ReadOnly SelectedIndexes As New HashSet(Of Integer)
         Public ReadOnly Property DisplayLayout As New UltraGridLayout
@@ -382,7 +383,12 @@ Namespace Infragistics.Win.UltraWinGrid
             m_view.MultiSelect = True
             m_view.ReadOnly = True
             Controls.Add(m_view)
-            AddHandler m_view.KeyDown, Sub(s, e) OnKeyDown(e)
+            ' Rows are selected by the user's mouse and keys only, not by the view's own binding.
+            AddHandler m_view.MouseDown, Sub(s, e) m_userSelecting = True
+            AddHandler m_view.KeyDown, Sub(s, e)
+                                           m_userSelecting = True
+                                           OnKeyDown(e)
+                                       End Sub
             AddHandler m_view.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler m_view.CellDoubleClick, Sub(s, e)
                                                   If e.RowIndex >= 0 AndAlso e.RowIndex < Rows.Count Then RaiseEvent DoubleClickRow(Me, New DoubleClickRowEventArgs(Rows(e.RowIndex)))
@@ -392,7 +398,7 @@ Namespace Infragistics.Win.UltraWinGrid
                                                       SetActive(m_view.CurrentCell.RowIndex, False)
                                                   End Sub
             AddHandler m_view.SelectionChanged, Sub(s, e)
-                                                    If m_updating OrElse View Is Nothing OrElse m_view.Rows.Count <> View.Count Then Exit Sub
+                                                    If m_updating OrElse Not m_userSelecting OrElse View Is Nothing OrElse m_view.Rows.Count <> View.Count Then Exit Sub
                                                     SelectedIndexes.Clear()
                                                     For Each r As DataGridViewRow In m_view.SelectedRows
                                                         SelectedIndexes.Add(r.Index)

@@ -22,7 +22,7 @@ Public Class frmLogIn
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch ex As Exception
-            clsUtility.WriteToLogFile("LogIn", ex.ToString())
+            clsUtility.WriteToLogFile("LogIn", ex.Message)
             MsgBox("Log In Error! Please see log file.", MsgBoxStyle.Information, "Log In")
         End Try
     End Sub

@@ -1,10 +1,33 @@
 Imports STS
 
 Public Class LoginTests
-    ''' <summary>Job 1: the start's connection test passes on the stored ConnectionString.</summary>
-    Public Sub ConnectionScreenTestsTheStoredConnection()
-        Dim frm As New frmDBConnect
-        Check(frm.IsConnectionOk, "the stored connection string should connect")
+    ''' <summary>
+    ''' Job 1: without a stored connection the screen lists this machine's server and its catalogs;
+    ''' an empty field gets its message; Save writes a ConnectionString that the start's test accepts.
+    ''' </summary>
+    Public Sub ConnectionScreenSavesAWorkingConnection()
+        Dim stored = ConnectionString
+        clsAppconfigSettings.RemoveSetting("ConnectionString")
+        Try
+            Dim frm As New frmDBConnect
+            Check(Not frm.IsConnectionOk, "no stored connection")
+            frm.Show()
+            Application.DoEvents()
+            frm.cbxServerName.SelectedIndex = 0
+            Equal("127.0.0.1", frm.cbxServerName.Text, "server listed")
+            Check(frm.cbxDBName.Items.Contains("SampleTrackingSystem"), "catalog listed")
+            frm.cbxDBName.Text = "SampleTrackingSystem"
+            frm.utxtPassword.Text = "secret"
+            frm.UltraButton2.PerformClick()
+            Check(Messages.Single().Contains("Please enter your login name."), "empty login name: " & Messages.Single())
+            Check(clsAppconfigSettings.ReadSetting("ConnectionString") Is Nothing, "nothing saved yet")
+            frm.utxtUserName.Text = "sa"
+            frm.UltraButton2.PerformClick()
+            Equal(DialogResult.Retry, frm.DialogResult, "result")
+            Check(New frmDBConnect().IsConnectionOk, "the saved connection is accepted")
+        Finally
+            clsAppconfigSettings.WriteSetting("ConnectionString", stored)
+        End Try
     End Sub
 
     ''' <summary>Job 2: an active user with the right password logs in.</summary>

@@ -197,13 +197,10 @@ Namespace Infragistics.Win.UltraWinGrid
             m_row = row
             m_column = column
         End Sub
-        Public Property Value() As Object
+        Public ReadOnly Property Value() As Object
             Get
                 Return m_row.DataRow(m_column.Key)
             End Get
-            Set(ByVal value As Object)
-                m_row.DataRow(m_column.Key) = value
-            End Set
         End Property
         Public Function GetText(ByVal mode As UltraWinMaskedEdit.MaskMode) As String
             Return m_column.FormatValue(Value)
@@ -252,13 +249,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Grid.SetSelected(Index, value)
             End Set
         End Property
-        Public Overrides Function Equals(ByVal obj As Object) As Boolean
-            Dim other = TryCast(obj, UltraGridRow)
-            Return other IsNot Nothing AndAlso other.Grid Is Grid AndAlso other.Index = Index
-        End Function
-        Public Overrides Function GetHashCode() As Integer
-            Return Index
-        End Function
     End Class
 
     Public Class RowEnumerator
@@ -329,10 +319,6 @@ Namespace Infragistics.Win.UltraWinGrid
 
     Public Class InitializeLayoutEventArgs
         Inherits EventArgs
-        Public ReadOnly Property Layout As UltraGridLayout
-        Friend Sub New(ByVal layout As UltraGridLayout)
-            Me.Layout = layout
-        End Sub
     End Class
 
     Public Class DoubleClickRowEventArgs
@@ -464,7 +450,7 @@ Namespace Infragistics.Win.UltraWinGrid
                     m_view.Columns.Add(viewCol)
                     col.ViewColumn = viewCol
                 Next
-                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs(DisplayLayout))
+                RaiseEvent InitializeLayout(Me, New InitializeLayoutEventArgs())
                 For Each col In DisplayLayout.Bands(0).Columns
                     col.Apply()
                 Next

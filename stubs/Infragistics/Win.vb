@@ -148,11 +148,6 @@ Namespace Infragistics.Win.UltraWinEditors
 
     Public Class UltraCheckEditor
         Inherits CheckBox
-        Implements ISupportInitialize
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class UltraDateTimeEditor

@@ -150,7 +150,8 @@ Friend Class SqlEngine
                         End While
                         result.Columns = New List(Of KeyValuePair(Of String, SqlType))
                         For i As Integer = 0 To reader.FieldCount - 1
-                            Dim type = ColumnType(declared(i), result.Rows.Select(Function(r) r(i)).FirstOrDefault(Function(v) Not IsDBNull(v)))
+                            Dim index = i
+                            Dim type = ColumnType(declared(i), result.Rows.Select(Function(r) r(index)).FirstOrDefault(Function(v) Not IsDBNull(v)))
                             result.Columns.Add(New KeyValuePair(Of String, SqlType)(reader.GetName(i), type))
                             For Each row In result.Rows
                                 row(i) = ToSqlValue(row(i), type)

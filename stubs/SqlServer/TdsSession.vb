@@ -10,7 +10,7 @@ Friend Class TdsSession
     Private Const TransactionManager As Byte = &HE, Attention As Byte = &H6, Reply As Byte = &H4
     Private Const DoneMore As UShort = &H1, DoneError As UShort = &H2, DoneInTransaction As UShort = &H4, DoneCount As UShort = &H10, DoneAttention As UShort = &H20
     ' SQL_Latin1_General_CP1_CI_AS
-    Private Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
+    Friend Shared ReadOnly Collation As Byte() = {&H9, &H4, &HD0, &H0, &H34}
     Private ReadOnly m_client As TcpClient
     Private ReadOnly m_stream As NetworkStream
     Private m_packetSize As Integer = 4096
@@ -363,6 +363,9 @@ Friend Class Tokens
         Dim longText As New List(Of Boolean)
         For i As Integer = 0 To result.Columns.Count - 1
             Dim column = result.Columns(i)
+            Dim index = i
+            ' Text longer than nvarchar(4000) goes as nvarchar(max).
+            longText.Add(column.Value = SqlType.NVarChar AndAlso result.Rows.Any(Function(r) r(index) IsNot Nothing AndAlso CStr(r(index)).Length > 4000))
             Int32(0)
             UInt16(&H9) ' nullable, updateable
             Select Case column.Value
@@ -372,13 +375,10 @@ Friend Class Tokens
                 Case SqlType.DateTime : Bytes({&H6F, 8})
                 Case SqlType.Float : Bytes({&H6D, 8})
                 Case Else
-                    Dim index = i
-                    Dim isLong = result.Rows.Any(Function(r) r(index) IsNot Nothing AndAlso CStr(r(index)).Length > 4000)
                     Byte1(&HE7)
-                    UInt16(If(isLong, &HFFFF, 8000))
-                    Bytes({&H9, &H4, &HD0, &H0, &H34})
+                    UInt16(If(longText(i), &HFFFF, 8000))
+                    Bytes(TdsSession.Collation)
             End Select
-            longText.Add(column.Value = SqlType.NVarChar AndAlso result.Rows.Any(Function(r) r(i) IsNot Nothing AndAlso CStr(r(i)).Length > 4000))
             Bytes(UnicodeBVarChar(column.Key))
         Next
         For Each row In result.Rows

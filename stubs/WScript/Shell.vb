@@ -5,7 +5,7 @@ Imports System.Runtime.InteropServices
 Namespace WScript
     <ProgId("WScript.Shell"), ComVisible(True)>
     Public Class Shell
-        Public Function Run(ByVal command As String, Optional ByVal windowStyle As Integer = 1, Optional ByVal waitOnReturn As Boolean = False) As Integer
+        Public Function Run(ByVal command As String, ByVal windowStyle As Integer) As Integer
             Dim program As String
             Dim arguments As String
             If command.StartsWith("""") Then

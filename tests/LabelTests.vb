@@ -36,20 +36,27 @@ Public Class LabelTests
         Answer(program)
         main.SelectLabelSoftwareMnuItem.PerformClick()
         Equal(program, clsAppconfigSettings.ReadSetting("BarTenderPath"), "saved path")
-        Dim formats As New frmLabelFormat(False)
-        formats.Show()
-        Answer(Format)
-        formats.ubtnAdd.PerformClick()
-        formats.ubtnExit.PerformClick()
+        Answer(Sub(dialog)
+                   Dim frm = DirectCast(dialog, frmLabelFormat)
+                   Answer(Format)
+                   ' The file dialog opens once this answer has returned.
+                   frm.BeginInvoke(Sub()
+                                       frm.ubtnAdd.PerformClick()
+                                       frm.ubtnExit.PerformClick()
+                                   End Sub)
+               End Sub)
+        main.LabelConfigMnuItem.PerformClick()
         Equal(Format, clsAppconfigSettings.ReadSetting("LabelFormatList"), "saved formats")
         g_objFormatArr.Clear()
         Call New frmMain().Show()
         Equal("Vial.btw", CType(g_objFormatArr(0), clsLabelFormat).Name, "loaded at start")
-        formats = New frmLabelFormat(False)
-        formats.Show()
-        formats.lstBxLabelFormat.SelectedIndex = 0
-        formats.ubtnRemove.PerformClick()
-        formats.ubtnExit.PerformClick()
+        Answer(Sub(dialog)
+                   Dim frm = DirectCast(dialog, frmLabelFormat)
+                   frm.lstBxLabelFormat.SelectedIndex = 0
+                   frm.ubtnRemove.PerformClick()
+                   frm.ubtnExit.PerformClick()
+               End Sub)
+        main.LabelConfigMnuItem.PerformClick()
         Check(clsAppconfigSettings.ReadSetting("LabelFormatList") Is Nothing, "removed")
     End Sub
 
@@ -69,8 +76,13 @@ Public Class LabelTests
         edit.utxtSampleBarcode.Text = "BC-9"
         edit.utxtSampleNotes.Text = "frozen"
         edit.ubtnSave.PerformClick()
+        ' No label program chosen yet: Print Label asks for it first.
+        Dim program = g_strBarTenderPath
+        g_strBarTenderPath = ""
+        Answer(program)
         Answer(AddressOf ChooseFirstFormat)
         edit.ubtnPrintLabel.PerformClick()
+        Equal(program, g_strBarTenderPath, "label program asked for")
         Equal(Format, clsAppconfigSettings.ReadSetting("CurrentLabelFormat"), "chosen format")
         Dim text = Printed(1)
         Check(text.Contains("*BC-9*") AndAlso text.Contains("Sample S-9  Plasma") AndAlso text.Contains("Location 07-07-07-07-07"), "label: " & text)

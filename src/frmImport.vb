@@ -136,9 +136,9 @@ Public Class frmImport
                 Else
                     bIsActive = False
                 End If
-                ' bResult is overwritten by each insert, so the value returned comes from the last
-                ' row's SampleInsert or from an exception, not from the earlier rows.
-                bResult = clsDatabaseFunctions.SampleInsert(Me.DtSetSample.Tables(0).Rows(I)("Sample No").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Sample Name").ToString, Me.DtSetSample.Tables(0).Rows(I)("Location").ToString, clsUtility.ConvertToInteger(projectId), sampleId, Me.DtSetSample.Tables(0).Rows(I)("Barcode").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Notes").ToString(), CDate(Me.DtSetSample.Tables(0).Rows(I)("Date").ToString()), clsUtility.ConvertToInteger(userId), bIsActive)
+                ' A row whose insert fails makes the result False; the later rows are still
+                ' inserted (And, not AndAlso, so each row's insert runs).
+                bResult = bResult And clsDatabaseFunctions.SampleInsert(Me.DtSetSample.Tables(0).Rows(I)("Sample No").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Sample Name").ToString, Me.DtSetSample.Tables(0).Rows(I)("Location").ToString, clsUtility.ConvertToInteger(projectId), sampleId, Me.DtSetSample.Tables(0).Rows(I)("Barcode").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Notes").ToString(), CDate(Me.DtSetSample.Tables(0).Rows(I)("Date").ToString()), clsUtility.ConvertToInteger(userId), bIsActive)
             Next I
         Catch ex As Exception
             clsUtility.WriteToLogFile("ImportSampleToDB", ex.Message)

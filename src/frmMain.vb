@@ -143,6 +143,8 @@ Public Class frmMain
         Try
             Dim arrStrLabelFormats As String() = Nothing
             Dim strLabelFormatList As String = clsAppconfigSettings.ReadSetting("LabelFormatList")
+            ' Emptied first: Load runs again after each new login.
+            g_objFormatArr.Clear()
             If Not strLabelFormatList Is Nothing Then
 
                 'To create Name and Path of  Label Format array from comma separated list string
@@ -235,12 +237,15 @@ Public Class frmMain
 
     ''' <summary>
     ''' The child is made a non-top-level form so it can be placed inside the right panel of the
-    ''' split container (Mono refuses a form with an MDI parent there).
+    ''' split container (Mono refuses a form with an MDI parent there). It takes the panel's size
+    ''' before Load, which sizes its grid from it, and fills the panel as a maximized MDI child does.
     ''' </summary>
     Private Sub ShowChildForm(ByVal frmChild As Form)
         'Docking the child form into SplitContainer1.Panel2 (right panel of SplitContainer1)
         frmChild.TopLevel = False
         frmChild.Parent = SplitContainer1.Panel2
+        frmChild.Size = SplitContainer1.Panel2.ClientSize
+        frmChild.Dock = DockStyle.Fill
         frmChild.Show()
     End Sub
 

@@ -358,6 +358,8 @@ Public Class frmProject
                 If mode = clsGlobal.FormMode.Create Then
                     Dim resultNo As Boolean = utxtProjNo.Focus()
                 End If
+                ' Back in Create mode, as after Clear, so the next save adds a new project.
+                mode = clsGlobal.FormMode.Create
             End If
         Catch ex As Exception
             clsUtility.WriteToLogFile("Save(Proj)", ex.Message)

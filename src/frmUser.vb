@@ -225,6 +225,8 @@ Public Class frmUser
                 If mode = clsGlobal.FormMode.Create Then
                     blnSetFocus = Me.utxtUserNo.Focus()
                 End If
+                ' Back in Create mode, as after Clear, so the next save adds a new user.
+                mode = clsGlobal.FormMode.Create
             End If
         Catch ex As Exception
             clsUtility.WriteToLogFile("Save(User)", ex.Message)

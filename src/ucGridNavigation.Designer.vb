@@ -91,7 +91,7 @@ Partial Class ucGridNavigation
         'ucGridNavigation
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.Controls.Add(Me.UltraGroupBox1)
         Me.Name = "ucGridNavigation"
         Me.Size = New System.Drawing.Size(240, 35)

@@ -92,6 +92,14 @@ Public Module Helpers
         Return Nothing
     End Function
 
+    ''' <summary>The main window with View Samples open, as after a login.</summary>
+    Public Function OpenSamples() As STS.frmSampleView
+        Dim main As New STS.frmMain
+        main.Show()
+        ClickItem(main.uxplerMenu, "View Samples (Vials)")
+        Return Application.OpenForms.OfType(Of STS.frmSampleView).Single()
+    End Function
+
     ''' <summary>Clicks the explorer bar item showing this text.</summary>
     Public Sub ClickItem(ByVal bar As Control, ByVal text As String)
         Find(Of Button)(bar, Function(b) b.Text = text).PerformClick()

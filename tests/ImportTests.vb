@@ -18,13 +18,18 @@ Public Class ImportTests
         Return file
     End Function
 
-    ''' <summary>Job 21: users, projects and samples are previewed, confirmed and stored.</summary>
-    Public Sub ImportFromExcel()
+    ''' <summary>Imports from Excel opened from a shown main window.</summary>
+    Private Function OpenImport() As frmImport
         Dim main As New frmMain
         main.Show()
         main.uxplerMenu.Groups.Cast(Of Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarGroup).Last().Selected = True
         ClickItem(main.uxplerMenu, "Imports from Excel")
-        Dim frm = Application.OpenForms.OfType(Of frmImport).Single()
+        Return Application.OpenForms.OfType(Of frmImport).Single()
+    End Function
+
+    ''' <summary>Job 21: users, projects and samples are previewed, confirmed and stored.</summary>
+    Public Sub ImportFromExcel()
+        Dim frm = OpenImport()
 
         frm.chkUser.Checked = True
         Answer(Workbook("users.xls", {"User No", "User Name", "Password", "IsActive"}, {"20", "Ann", "a", "True"}, {"21", "Bob", "b", "False"}))
@@ -54,10 +59,29 @@ Public Class ImportTests
         Equal(New Date(2026, 3, 5), child.Rows(0)(0), "date")
     End Sub
 
-    ''' <summary>A file that is not a workbook leaves the grid empty and a line in the log.</summary>
+    ''' <summary>A sample row that fails makes the import report an error; the good row is still stored.</summary>
+    Public Sub FailedSampleRowIsReported()
+        clsDatabaseFunctions.ProjectInsert("P1", "Alpha", True)
+        Dim frm = OpenImport()
+        frm.chkSample.Checked = True
+        Answer(Workbook("samples.xls", {"Sample No", "Sample Name", "Location", "Project Name", "User Name", "Parent No", "Barcode", "Notes", "Date", "Sample IsActive"},
+                        {"S-1", "Blood", "01-02-03-04-05", "Unknown", "Administrator", "", "B1", "n", "2026-03-04", "True"},
+                        {"S-2", "Serum", "01-02-03-04-06", "Alpha", "Administrator", "", "B2", "n", "2026-03-05", "True"}))
+        frm.ubtnBrowseSamples.PerformClick()
+        Answer("Yes")
+        ClickItem(frm.uexplerRightMenu, "Import Samples")
+        Equal("Error Importing Samples", frm.ulblResult.Text, "result")
+        Equal("S-2", Sql("SELECT SampleNo FROM Sample").Rows.Cast(Of DataRow).Single()(0), "stored sample")
+    End Sub
+
+    ''' <summary>A file that is not a workbook leaves the preview empty and a line in the log.</summary>
     Public Sub NotAWorkbookIsLogged()
         IO.File.WriteAllText("notes.xls", "plain text")
-        Check(clsUtility.ReadFromExcel(IO.Path.GetFullPath("notes.xls")) Is Nothing, "nothing read")
+        Dim frm = OpenImport()
+        frm.chkSample.Checked = True
+        Answer(IO.Path.GetFullPath("notes.xls"))
+        frm.ubtnBrowseSamples.PerformClick()
+        Equal(0, frm.gridImportSamples.Rows.Count, "rows previewed")
         Dim log = IO.Path.Combine(Application.StartupPath, "Log_" & Format(Today, "dd-MM-yy") & ".txt")
         Check(IO.File.ReadAllText(log).Contains("ReadFromExcel"), "logged")
     End Sub

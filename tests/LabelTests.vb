@@ -20,7 +20,7 @@ Public Class LabelTests
     Private Sub Seed()
         IO.File.Delete(Output)
         g_strBarTenderPath = IO.Path.Combine(Application.StartupPath, "BarTender.exe")
-        g_objFormatArr.Add(New clsLabelFormat(Format, "Vial.btw"))
+        clsAppconfigSettings.WriteSetting("LabelFormatList", Format)
         clsDatabaseFunctions.ProjectInsert("P1", "Alpha", True)
         Dim id = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
         For Each no In {"S-1", "S-2", "S-3"}
@@ -63,8 +63,7 @@ Public Class LabelTests
     ''' <summary>Job 15: a saved sample's Print Label prints its label with the chosen format.</summary>
     Public Sub PrintLabelOfSavedSample()
         Seed()
-        Dim view As New frmSampleView(New frmMain)
-        view.Show()
+        Dim view = OpenSamples()
         view.InsertMnuItm.PerformClick()
         Dim edit = Application.OpenForms.OfType(Of frmSampleEdit).Single()
         edit.utxtSampleNo.Text = "S-9"
@@ -91,14 +90,12 @@ Public Class LabelTests
     ''' <summary>Job 14: the selected rows are printed; with none selected a message and no label.</summary>
     Public Sub PrintLabelsForSelectedSamples()
         Seed()
-        Dim view As New frmSampleView(New frmMain)
-        view.Show()
+        Dim view = OpenSamples()
         view.ubtnSearch.PerformClick()
         Answer(AddressOf ChooseFirstFormat)
         ClickItem(view.uexplerRightMenu, "Print Labels")
         Check(Messages.Any(Function(m) m.StartsWith("Label Printing")), "no row selected: " & String.Join(";", Messages))
-        Threading.Thread.Sleep(500)
-        Check(Not IO.File.Exists(Output), "nothing printed")
+        Equal(1, IO.File.ReadAllLines(g_strLabelDataPath).Length, "label data lines with no row selected")
         view.gridUserNav.Rows(0).Selected = True
         view.gridUserNav.Rows(2).Selected = True
         Answer(AddressOf ChooseFirstFormat)

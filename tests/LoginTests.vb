@@ -33,6 +33,7 @@ Public Class LoginTests
     ''' <summary>Job 2: an active user with the right password logs in.</summary>
     Public Sub ActiveUserWithRightPasswordLogsIn()
         g_intLogInResult = -1
+        g_CurrentUser = Nothing
         Dim frm As New frmLogIn
         frm.Show()
         frm.utxtUserNo.Text = "1"

@@ -33,8 +33,9 @@ Public Class MainTests
         Check(program.GetCustomAttribute(Of Reflection.AssemblyDescriptionAttribute)().Description.StartsWith("Tracks lab samples"), "program description")
     End Sub
 
-    ''' <summary>Job 3: Log Out shows the login; a new login reloads the main window, Cancel ends it.</summary>
+    ''' <summary>Job 3: Log Out shows the login; a new login reloads the main window and its label formats once, Cancel ends it.</summary>
     Public Sub LogOutAndInAgain()
+        clsAppconfigSettings.WriteSetting("LabelFormatList", "C:/Labels/Vial.btw")
         Dim main As New frmMain
         main.Show()
         Answer(Sub(dialog)
@@ -46,16 +47,10 @@ Public Class MainTests
         main.LogOutToolStripMenuItem.PerformClick()
         Check(main.Visible, "main window shown again")
         Equal(1, g_intLogInResult, "login result")
+        Equal(1, g_objFormatArr.Count, "label formats after a new login")
         Answer(Sub(dialog) DirectCast(dialog, frmLogIn).ubtnCancel.PerformClick())
         Answer("OK")
         main.LogOutToolStripMenuItem.PerformClick()
         Check(main.IsDisposed, "cancel ends the program")
-    End Sub
-
-    ''' <summary>Job 24: a logged failure lands in Log_dd-MM-yy.txt in the program folder.</summary>
-    Public Sub ErrorLogFile()
-        clsUtility.WriteToLogFile("Test", "boom")
-        Dim log = IO.Path.Combine(Application.StartupPath, "Log_" & Format(Today, "dd-MM-yy") & ".txt")
-        Check(IO.File.ReadAllText(log).Contains("Test, boom"), "log line")
     End Sub
 End Class

@@ -9,7 +9,7 @@ Public Class ManageTests
         Return Application.OpenForms.OfType(Of T).Single()
     End Function
 
-    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused.</summary>
+    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused; a save after an update adds.</summary>
     Public Sub ManageProjects()
         Dim frm = Open(Of frmProject)("Manage Projects")
         frm.utxtProjNo.Text = "P-1"
@@ -30,6 +30,11 @@ Public Class ManageTests
         frm.utxtProjName.Text = "Beta"
         frm.ubtnSave.PerformClick()
         Equal("Beta", Sql("SELECT ProjectName FROM Project").Rows(0)(0), "edited name")
+        frm.utxtProjNo.Text = "P-2"
+        frm.utxtProjName.Text = "Gamma"
+        frm.ubtnSave.PerformClick()
+        Equal(2, Sql("SELECT * FROM Project").Rows.Count, "projects after a new one following an update")
+        Sql("DELETE FROM Project WHERE ProjectNo = 'P-2'")
         Dim id = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
         clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), id, -1, "B", "N", Today, 1, True)
         frm.ubtnSearch.PerformClick()

@@ -35,6 +35,13 @@ Public Class ReportTests
         frm.ubtnRun.PerformClick()
         text = Shown()
         Check(text.Contains("S-1") AndAlso text.Contains("S-2") AndAlso text.Contains("Alpha"), "all projects: " & text)
+        Answer(Sub(dialog)
+                   Dim list = DirectCast(dialog, frmProject)
+                   list.gridUserNav.ActiveRow = list.gridUserNav.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("ProjectName").Value.ToString() = "Alpha")
+                   list.SelectMnuItem.PerformClick()
+               End Sub)
+        frm.btnSearchProject.PerformClick()
+        Equal("Alpha", frm.cbxProject.Text, "project picked from the list")
     End Sub
 
     ''' <summary>Job 19: all dates, or a range; a start after the end is refused.</summary>
@@ -65,13 +72,13 @@ Public Class ReportTests
         Check(line.StartsWith("S-1" & vbTab & "S-2"), "child row: " & line)
     End Sub
 
-    ''' <summary>A missing report file leaves an empty viewer and a line in the log.</summary>
+    ''' <summary>Job 24: a missing report file leaves an empty viewer and a line in Log_dd-MM-yy.txt in the program folder.</summary>
     Public Sub MissingReportFileIsLogged()
         g_strReportFileName = "\Reports\missing.rpt"
         Dim viewer As New frmReportViewer
         viewer.Show()
         Equal("", Find(Of TextBox)(viewer.crystalRptVw, Function(t) True).Text, "viewer text")
         Dim log = IO.Path.Combine(Application.StartupPath, "Log_" & Format(Today, "dd-MM-yy") & ".txt")
-        Check(IO.File.ReadAllText(log).Contains("LoadReport"), "logged")
+        Check(IO.File.ReadAllLines(log).Any(Function(l) l.StartsWith("LoadReport") AndAlso l.Contains("missing.rpt")), "logged")
     End Sub
 End Class

@@ -1,16 +1,8 @@
 Imports Infragistics.Win.UltraWinGrid
 
 Public Class SampleTests
-    Private main As frmMain
     Private view As frmSampleView
 
-    ''' <summary>The main window with View Samples open, as after a login.</summary>
-    Private Sub OpenSamples()
-        main = New frmMain
-        main.Show()
-        ClickItem(main.uxplerMenu, "View Samples (Vials)")
-        view = Application.OpenForms.OfType(Of frmSampleView).Single()
-    End Sub
 
     Private Function SeedProject(ByVal no As String, ByVal name As String) As Integer
         clsDatabaseFunctions.ProjectInsert(no, name, True)
@@ -31,7 +23,7 @@ Public Class SampleTests
         SeedSample("S-100", "Blood", p)
         SeedSample("S-101", "Serum", p)
         SeedSample("X-200", "Blood", p)
-        OpenSamples()
+        view = OpenSamples()
         view.utxtSearchSampleNo.Text = "S-10"
         view.ubtnSearch.PerformClick()
         Equal(2, view.gridUserNav.Rows.Count, "rows for S-10")
@@ -52,18 +44,18 @@ Public Class SampleTests
 
     ''' <summary>A start date after the end date is refused.</summary>
     Public Sub SearchRefusesInvalidDateRange()
-        OpenSamples()
+        view = OpenSamples()
         view.uchkEnableDate.Checked = True
         view.udtpkSampleStartDate.Value = Today
         view.udtpkSampleEndDate.Value = Today.AddDays(-2)
         view.ubtnSearch.PerformClick()
-        Check(Messages.Count = 1 OrElse view.ulblResult.Text <> "", "an invalid range must be reported")
+        Equal("Invalid Date: Start Date can not be greater than End Date!", String.Join(";", Messages), "message")
     End Sub
 
     ''' <summary>Job 7: a scanned barcode that is found is listed; one not found opens a new sample with it.</summary>
     Public Sub ScanBarcode()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"), barcode:="BC-1")
-        OpenSamples()
+        view = OpenSamples()
         view.utxtBarcode.Text = "BC-1"
         PressKey(view.utxtBarcode, Keys.Enter)
         Equal(1, view.gridUserNav.Rows.Count, "rows for a known barcode")
@@ -75,7 +67,7 @@ Public Class SampleTests
     ''' <summary>Job 8: insert a sample: saved, listed, label data written, Print Label enabled.</summary>
     Public Sub AddSample()
         SeedProject("P1", "Alpha")
-        OpenSamples()
+        view = OpenSamples()
         view.InsertMnuItm.PerformClick()
         Dim edit = EditForm()
         edit.utxtSampleNo.Text = "S-500"
@@ -101,7 +93,7 @@ Public Class SampleTests
     ''' <summary>Required fields turn red; a duplicate number is refused.</summary>
     Public Sub AddSampleRules()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"))
-        OpenSamples()
+        view = OpenSamples()
         view.InsertMnuItm.PerformClick()
         Dim edit = EditForm()
         edit.ubtnSave.PerformClick()
@@ -125,7 +117,7 @@ Public Class SampleTests
         Dim p = SeedProject("P1", "Alpha")
         SeedSample("S-1", "Blood", p)
         SeedSample("S-2", "Serum", p)
-        OpenSamples()
+        view = OpenSamples()
         view.ubtnSearch.PerformClick()
         view.gridUserNav.ActiveRow = view.gridUserNav.Rows(0)
         PressKey(view.gridUserNav, Keys.Enter)
@@ -148,7 +140,7 @@ Public Class SampleTests
         Dim p = SeedProject("P1", "Alpha")
         SeedSample("S-1", "Parent", p)
         SeedSample("S-2", "Child", p, CInt(Sql("SELECT SampleID FROM Sample WHERE SampleNo = 'S-1'").Rows(0)(0)))
-        OpenSamples()
+        view = OpenSamples()
         view.ubtnSearch.PerformClick()
         view.gridUserNav.ActiveRow = view.gridUserNav.Rows(0)
         Answer("No")
@@ -166,7 +158,7 @@ Public Class SampleTests
     ''' <summary>Job 11: the parent search lists samples in Select mode; Select puts the number into the parent box.</summary>
     Public Sub PickParentSample()
         SeedSample("S-1", "Parent", SeedProject("P1", "Alpha"))
-        OpenSamples()
+        view = OpenSamples()
         view.InsertMnuItm.PerformClick()
         Dim edit = EditForm()
         Answer(Sub(dialog)
@@ -182,7 +174,7 @@ Public Class SampleTests
     ''' <summary>Job 12: the project search button opens the project list in Select mode and sets the project box.</summary>
     Public Sub PickProject()
         SeedProject("P1", "Alpha")
-        OpenSamples()
+        view = OpenSamples()
         Answer(Sub(dialog)
                    Dim list = DirectCast(dialog, frmProject)
                    list.ubtnSearch.PerformClick()
@@ -196,7 +188,7 @@ Public Class SampleTests
     ''' <summary>Job 13: Export writes a real .xls with the grid's rows.</summary>
     Public Sub ExportSamplesToExcel()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"))
-        OpenSamples()
+        view = OpenSamples()
         view.ubtnSearch.PerformClick()
         Dim file = IO.Path.GetFullPath("samples.xls")
         IO.File.Delete(file)

@@ -184,12 +184,14 @@ Namespace Infragistics.Win.UltraWinToolTip
         Public Sub SetUltraToolTip(ByVal ctl As Control, ByVal info As UltraToolTipInfo)
             m_infos(ctl) = info
         End Sub
-        ''' <summary>Shows the control's tip text unless its info is disabled.</summary>
+        ''' <summary>Shows the control's tip text unless its info is disabled, below the pointer so
+        ''' that a second click of a double click still reaches the control.</summary>
         Public Sub ShowToolTip(ByVal ctl As Control)
             Dim info As UltraToolTipInfo = Nothing
             If m_infos.TryGetValue(ctl, info) AndAlso info.Enabled <> DefaultableBoolean.False AndAlso ctl.IsHandleCreated Then
                 m_toolTip.ToolTipTitle = info.ToolTipTitle
-                m_toolTip.Show(info.ToolTipText, ctl, ctl.PointToClient(Cursor.Position), 3000)
+                Dim ptTip As Point = ctl.PointToClient(Cursor.Position)
+                m_toolTip.Show(info.ToolTipText, ctl, ptTip.X, ptTip.Y + SystemInformation.CursorSize.Height, 3000)
             End If
         End Sub
     End Class

@@ -5,39 +5,39 @@ Imports System.Xml
 ''' disk and each read opens the file afresh, so a read sees the last write.
 ''' </summary>
 Public Class clsAppconfigSettings
-    Private Shared Function LoadConfig(ByRef settings As XmlElement) As XmlDocument
-        Dim doc As New XmlDocument
-        doc.Load(getConfigFilePath())
-        settings = doc.DocumentElement.SelectSingleNode("appSettings")
-        If settings Is Nothing Then settings = doc.DocumentElement.AppendChild(doc.CreateElement("appSettings"))
-        Return doc
+    Private Shared Function LoadConfig(ByRef objSettings As XmlElement) As XmlDocument
+        Dim objDoc As New XmlDocument
+        objDoc.Load(getConfigFilePath())
+        objSettings = objDoc.DocumentElement.SelectSingleNode("appSettings")
+        If objSettings Is Nothing Then objSettings = objDoc.DocumentElement.AppendChild(objDoc.CreateElement("appSettings"))
+        Return objDoc
     End Function
 
     Public Shared Function ReadSetting(ByVal strKey As String) As String
-        Dim settings As XmlElement = Nothing
-        LoadConfig(settings)
-        Dim node As XmlElement = settings.SelectSingleNode("add[@key='" & strKey & "']")
-        Return If(node Is Nothing, Nothing, node.GetAttribute("value"))
+        Dim objSettings As XmlElement = Nothing
+        LoadConfig(objSettings)
+        Dim objNode As XmlElement = objSettings.SelectSingleNode("add[@key='" & strKey & "']")
+        Return If(objNode Is Nothing, Nothing, objNode.GetAttribute("value"))
     End Function
 
     Public Shared Sub WriteSetting(ByVal strKey As String, ByVal strValue As String)
-        Dim settings As XmlElement = Nothing
-        Dim doc As XmlDocument = LoadConfig(settings)
-        Dim node As XmlElement = settings.SelectSingleNode("add[@key='" & strKey & "']")
-        If node Is Nothing Then
-            node = settings.AppendChild(doc.CreateElement("add"))
-            node.SetAttribute("key", strKey)
+        Dim objSettings As XmlElement = Nothing
+        Dim objDoc As XmlDocument = LoadConfig(objSettings)
+        Dim objNode As XmlElement = objSettings.SelectSingleNode("add[@key='" & strKey & "']")
+        If objNode Is Nothing Then
+            objNode = objSettings.AppendChild(objDoc.CreateElement("add"))
+            objNode.SetAttribute("key", strKey)
         End If
-        node.SetAttribute("value", strValue)
-        doc.Save(getConfigFilePath())
+        objNode.SetAttribute("value", strValue)
+        objDoc.Save(getConfigFilePath())
     End Sub
 
     Public Shared Sub RemoveSetting(ByVal strKey As String)
-        Dim settings As XmlElement = Nothing
-        Dim doc As XmlDocument = LoadConfig(settings)
-        Dim node As XmlNode = settings.SelectSingleNode("add[@key='" & strKey & "']")
-        If node IsNot Nothing Then settings.RemoveChild(node)
-        doc.Save(getConfigFilePath())
+        Dim objSettings As XmlElement = Nothing
+        Dim objDoc As XmlDocument = LoadConfig(objSettings)
+        Dim objNode As XmlNode = objSettings.SelectSingleNode("add[@key='" & strKey & "']")
+        If objNode IsNot Nothing Then objSettings.RemoveChild(objNode)
+        objDoc.Save(getConfigFilePath())
     End Sub
 
     Public Shared Function getConfigFilePath() As String

@@ -35,26 +35,26 @@ Public Class clsUtility
     Public Shared Function ReadFromExcel(ByVal strTextFileName As String) As DataSet
         Dim dsTemp As DataSet = Nothing
         Try
-            Using stream As New FileStream(strTextFileName, FileMode.Open, FileAccess.Read)
+            Using fsExcel As New FileStream(strTextFileName, FileMode.Open, FileAccess.Read)
                 ' Only the worksheet named Sheet1 is read, from an Excel 97-2003 workbook; its first
                 ' row holds the column names and every cell is read as the text it shows.
-                Dim sheet As NPOI.SS.UserModel.ISheet = New NPOI.HSSF.UserModel.HSSFWorkbook(stream).GetSheet("Sheet1")
-                Dim formatter As New NPOI.SS.UserModel.DataFormatter()
+                Dim objSheet As NPOI.SS.UserModel.ISheet = New NPOI.HSSF.UserModel.HSSFWorkbook(fsExcel).GetSheet("Sheet1")
+                Dim objFormatter As New NPOI.SS.UserModel.DataFormatter()
                 ' The table is named "Table", so callers find the rows in the table of that name.
-                Dim table As New DataTable("Table")
-                For Each cell As NPOI.SS.UserModel.ICell In sheet.GetRow(0)
-                    table.Columns.Add(formatter.FormatCellValue(cell))
+                Dim dtTable As New DataTable("Table")
+                For Each cell As NPOI.SS.UserModel.ICell In objSheet.GetRow(0)
+                    dtTable.Columns.Add(objFormatter.FormatCellValue(cell))
                 Next
-                For i As Integer = 1 To sheet.LastRowNum
-                    If sheet.GetRow(i) Is Nothing Then Continue For
-                    Dim row As DataRow = table.NewRow()
-                    For c As Integer = 0 To table.Columns.Count - 1
-                        row(c) = formatter.FormatCellValue(sheet.GetRow(i).GetCell(c))
+                For i As Integer = 1 To objSheet.LastRowNum
+                    If objSheet.GetRow(i) Is Nothing Then Continue For
+                    Dim drRow As DataRow = dtTable.NewRow()
+                    For c As Integer = 0 To dtTable.Columns.Count - 1
+                        drRow(c) = objFormatter.FormatCellValue(objSheet.GetRow(i).GetCell(c))
                     Next
-                    table.Rows.Add(row)
+                    dtTable.Rows.Add(drRow)
                 Next
                 dsTemp = New DataSet()
-                dsTemp.Tables.Add(table)
+                dsTemp.Tables.Add(dtTable)
             End Using
         Catch ex As Exception
             WriteToLogFile("ReadFromExcel", ex.Message)

@@ -39,16 +39,16 @@ Namespace Global.SampleTrackingSystemDK
             Return cn
         End Function
 
-        ''' <summary>Calls work with a command on the open transaction's connection, or on a connection of its own.</summary>
-        Friend Function Run(Of T)(ByVal sql As String, ByVal parameters As Object(), ByVal work As Func(Of SqlCommand, T)) As T
+        ''' <summary>Calls funcWork with a command on the open transaction's connection, or on a connection of its own.</summary>
+        Friend Function Run(Of T)(ByVal strSql As String, ByVal arrObjParameters As Object(), ByVal funcWork As Func(Of SqlCommand, T)) As T
             Dim tx = DeklaritTransaction.Current
             Dim cn = If(tx Is Nothing, Open(), tx.Connection)
             Try
-                Using cmd As New SqlCommand(sql, cn, If(tx Is Nothing, Nothing, tx.Transaction))
-                    For i As Integer = 0 To parameters.Length - 1 Step 2
-                        cmd.Parameters.AddWithValue(CStr(parameters(i)), If(parameters(i + 1), DBNull.Value))
+                Using cmd As New SqlCommand(strSql, cn, If(tx Is Nothing, Nothing, tx.Transaction))
+                    For i As Integer = 0 To arrObjParameters.Length - 1 Step 2
+                        cmd.Parameters.AddWithValue(CStr(arrObjParameters(i)), If(arrObjParameters(i + 1), DBNull.Value))
                     Next
-                    Return work(cmd)
+                    Return funcWork(cmd)
                 End Using
             Finally
                 If tx Is Nothing Then cn.Dispose()
@@ -56,17 +56,17 @@ Namespace Global.SampleTrackingSystemDK
         End Function
 
         ''' <summary>Fills the data set's first table (made when missing) with the rows of the query.</summary>
-        Friend Sub Fill(ByVal ds As DataSet, ByVal sql As String, ByVal ParamArray parameters As Object())
+        Friend Sub Fill(ByVal ds As DataSet, ByVal strSql As String, ByVal ParamArray arrObjParameters As Object())
             If ds.Tables.Count = 0 Then ds.Tables.Add()
-            Run(sql, parameters, Function(cmd)
-                                     Using da As New SqlDataAdapter(cmd)
-                                         Return da.Fill(ds.Tables(0))
-                                     End Using
-                                 End Function)
+            Run(strSql, arrObjParameters, Function(cmd)
+                                                  Using da As New SqlDataAdapter(cmd)
+                                                      Return da.Fill(ds.Tables(0))
+                                                  End Using
+                                              End Function)
         End Sub
 
-        Friend Function Execute(ByVal sql As String, ByVal ParamArray parameters As Object()) As Object
-            Return Run(sql, parameters, Function(cmd) cmd.ExecuteScalar())
+        Friend Function Execute(ByVal strSql As String, ByVal ParamArray arrObjParameters As Object()) As Object
+            Return Run(strSql, arrObjParameters, Function(cmd) cmd.ExecuteScalar())
         End Function
 
         Friend Function Contains(ByVal value As String) As String

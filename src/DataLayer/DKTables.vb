@@ -16,38 +16,38 @@ Namespace Global.SampleTrackingSystemDK
 
     ''' <summary>Reads one database table into a DKDataSet and writes its changed rows back.</summary>
     Public MustInherit Class DKDataAdapter
-        Private ReadOnly m_table As String
-        Private ReadOnly m_key As String
+        Private ReadOnly m_strTable As String
+        Private ReadOnly m_strKey As String
         Protected Sub New(ByVal table As String, ByVal key As String)
-            m_table = table
-            m_key = key
+            m_strTable = table
+            m_strKey = key
         End Sub
         Public Sub Fill(ByVal ds As DataSet)
-            DKConnection.Fill(ds, "SELECT * FROM [" & m_table & "]")
+            DKConnection.Fill(ds, "SELECT * FROM [" & m_strTable & "]")
         End Sub
         Protected Sub FillByKey(ByVal ds As DataSet, ByVal id As Object)
-            DKConnection.Fill(ds, "SELECT * FROM [" & m_table & "] WHERE " & m_key & " = @ID", "@ID", id)
+            DKConnection.Fill(ds, "SELECT * FROM [" & m_strTable & "] WHERE " & m_strKey & " = @ID", "@ID", id)
         End Sub
 
         ''' <summary>Inserts the added rows, updates the modified and deletes the deleted ones.</summary>
         Public Sub Update(ByVal ds As DataSet)
             Dim table = ds.Tables(0)
             For Each row As DataRow In table.Rows.Cast(Of DataRow).ToList()
-                Dim cols = table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) Not c.Equals(m_key, StringComparison.OrdinalIgnoreCase)).ToList()
+                Dim cols = table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) Not c.Equals(m_strKey, StringComparison.OrdinalIgnoreCase)).ToList()
                 Dim params As New List(Of Object)
                 For Each c In cols
                     If row.RowState <> DataRowState.Deleted Then params.AddRange({"@" & c, row(c)})
                 Next
                 Select Case row.RowState
                     Case DataRowState.Added
-                        row(m_key) = DKConnection.Execute("INSERT INTO [" & m_table & "] (" & String.Join(", ", cols) & ") VALUES (" &
+                        row(m_strKey) = DKConnection.Execute("INSERT INTO [" & m_strTable & "] (" & String.Join(", ", cols) & ") VALUES (" &
                             String.Join(", ", cols.Select(Function(c) "@" & c)) & "); SELECT SCOPE_IDENTITY()", params.ToArray())
                     Case DataRowState.Modified
-                        params.AddRange({"@ID", row(m_key)})
-                        DKConnection.Execute("UPDATE [" & m_table & "] SET " & String.Join(", ", cols.Select(Function(c) c & " = @" & c)) &
-                            " WHERE " & m_key & " = @ID", params.ToArray())
+                        params.AddRange({"@ID", row(m_strKey)})
+                        DKConnection.Execute("UPDATE [" & m_strTable & "] SET " & String.Join(", ", cols.Select(Function(c) c & " = @" & c)) &
+                            " WHERE " & m_strKey & " = @ID", params.ToArray())
                     Case DataRowState.Deleted
-                        DKConnection.Execute("DELETE FROM [" & m_table & "] WHERE " & m_key & " = @ID", "@ID", row(m_key, DataRowVersion.Original))
+                        DKConnection.Execute("DELETE FROM [" & m_strTable & "] WHERE " & m_strKey & " = @ID", "@ID", row(m_strKey, DataRowVersion.Original))
                 End Select
             Next
             table.AcceptChanges()

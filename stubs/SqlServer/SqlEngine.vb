@@ -12,7 +12,6 @@ Friend Enum SqlType
     BigInt
     Bit
     DateTime
-    Float
     NVarChar
 End Enum
 
@@ -21,7 +20,6 @@ Friend Class StatementResult
     Public Columns As List(Of KeyValuePair(Of String, SqlType))
     Public Rows As New List(Of Object())
     Public RowCount As Long = -1
-    Public ErrorNumber As Integer
     Public ErrorMessage As String
 End Class
 
@@ -165,7 +163,6 @@ Friend Class SqlEngine
             End Using
         Catch ex As SqliteException
             result.ErrorMessage = ex.Message
-            result.ErrorNumber = If(ex.Message.Contains("FOREIGN KEY"), 547, If(ex.Message.Contains("UNIQUE"), 2627, If(ex.Message.Contains("syntax"), 102, 50000)))
         End Try
         Return result
     End Function
@@ -176,9 +173,7 @@ Friend Class SqlEngine
         If declared.Contains("int") Then Return If(declared = "integer" AndAlso TypeOf sample Is Long AndAlso CLng(sample) > Integer.MaxValue, SqlType.BigInt, SqlType.Int)
         If declared.Contains("bit") Then Return SqlType.Bit
         If declared.Contains("date") Then Return SqlType.DateTime
-        If declared.Contains("real") OrElse declared.Contains("float") OrElse declared.Contains("double") Then Return SqlType.Float
         If declared.Contains("char") OrElse declared.Contains("text") OrElse sample Is Nothing OrElse TypeOf sample Is String Then Return SqlType.NVarChar
-        If TypeOf sample Is Double Then Return SqlType.Float
         Return SqlType.BigInt
     End Function
 
@@ -189,7 +184,6 @@ Friend Class SqlEngine
             Case SqlType.BigInt : Return Convert.ToInt64(value)
             Case SqlType.Bit : Return If(TypeOf value Is String, CStr(value).Equals("True", StringComparison.OrdinalIgnoreCase) OrElse CStr(value) = "1", Convert.ToInt64(value) <> 0)
             Case SqlType.DateTime : Return Date.Parse(value.ToString(), Globalization.CultureInfo.InvariantCulture)
-            Case SqlType.Float : Return Convert.ToDouble(value)
             Case Else : Return If(TypeOf value Is Byte(), Convert.ToBase64String(value), Convert.ToString(value, Globalization.CultureInfo.InvariantCulture))
         End Select
     End Function

@@ -200,7 +200,7 @@ Friend Class TdsSession
     Private Shared Function ReadValue(ByVal r As BinaryReader) As Object
         Dim type = r.ReadByte()
         Select Case type
-            Case &H26, &H68, &H6F, &H6D ' INTN, BITN, DATETIMN, FLTN
+            Case &H26, &H68, &H6F ' INTN, BITN, DATETIMN
                 r.ReadByte()
                 Dim length = r.ReadByte()
                 If length = 0 Then Return Nothing
@@ -208,34 +208,15 @@ Friend Class TdsSession
                 Select Case type
                     Case &H26 : Return If(length = 8, BitConverter.ToInt64(bytes, 0), If(length = 4, CLng(BitConverter.ToInt32(bytes, 0)), If(length = 2, CLng(BitConverter.ToInt16(bytes, 0)), CLng(bytes(0)))))
                     Case &H68 : Return If(bytes(0) <> 0, 1L, 0L)
-                    Case &H6D : Return If(length = 8, BitConverter.ToDouble(bytes, 0), CDbl(BitConverter.ToSingle(bytes, 0)))
                     Case Else
                         Dim value = New Date(1900, 1, 1).AddDays(BitConverter.ToInt32(bytes, 0)).AddMilliseconds(Math.Round(BitConverter.ToUInt32(bytes, 4) * 10 / 3.0))
                         Return value.ToString(If(value.Millisecond = 0, "yyyy-MM-dd HH:mm:ss", "yyyy-MM-dd HH:mm:ss.fff"))
                 End Select
-            Case &HE7, &HEF, &HA7, &HAF ' NVARCHAR, NCHAR, VARCHAR, CHAR
-                Dim maxLength = r.ReadUInt16()
+            Case &HE7, &HEF ' NVARCHAR, NCHAR
+                r.ReadUInt16()
                 r.ReadBytes(5)
-                Dim enc = If(type = &HE7 OrElse type = &HEF, Encoding.Unicode, Encoding.Latin1)
-                If maxLength = &HFFFF Then
-                    If r.ReadUInt64() = UInt64.MaxValue Then Return Nothing
-                    Dim data As New MemoryStream
-                    Do
-                        Dim chunk = r.ReadInt32()
-                        If chunk = 0 Then Exit Do
-                        data.Write(r.ReadBytes(chunk), 0, chunk)
-                    Loop
-                    Return enc.GetString(data.ToArray())
-                End If
                 Dim length = r.ReadUInt16()
                 If length = &HFFFF Then Return Nothing
-                Return enc.GetString(r.ReadBytes(length))
-            Case &H63 ' NTEXT
-                r.ReadInt32()
-                r.ReadBytes(5)
-                r.ReadBytes(r.ReadByte())
-                Dim length = r.ReadInt32()
-                If length = -1 Then Return Nothing
                 Return Encoding.Unicode.GetString(r.ReadBytes(length))
             Case Else
                 Throw New InvalidDataException("Parameter type 0x" & type.ToString("X2") & " is not supported.")
@@ -272,7 +253,7 @@ Friend Class TdsSession
             Dim result = results(i)
             Dim status As UShort = tx
             If result.ErrorMessage IsNot Nothing Then
-                w.ErrorToken(result.ErrorNumber, result.ErrorMessage)
+                w.ErrorToken(50000, result.ErrorMessage)
                 status = status Or DoneError
                 failed = True
             ElseIf result.Columns IsNot Nothing Then
@@ -360,12 +341,7 @@ Friend Class Tokens
     Public Sub Results(ByVal result As StatementResult)
         Byte1(&H81)
         UInt16(result.Columns.Count)
-        Dim longText As New List(Of Boolean)
-        For i As Integer = 0 To result.Columns.Count - 1
-            Dim column = result.Columns(i)
-            Dim index = i
-            ' Text longer than nvarchar(4000) goes as nvarchar(max).
-            longText.Add(column.Value = SqlType.NVarChar AndAlso result.Rows.Any(Function(r) r(index) IsNot Nothing AndAlso CStr(r(index)).Length > 4000))
+        For Each column In result.Columns
             Int32(0)
             UInt16(&H9) ' nullable, updateable
             Select Case column.Value
@@ -373,10 +349,9 @@ Friend Class Tokens
                 Case SqlType.BigInt : Bytes({&H26, 8})
                 Case SqlType.Bit : Bytes({&H68, 1})
                 Case SqlType.DateTime : Bytes({&H6F, 8})
-                Case SqlType.Float : Bytes({&H6D, 8})
                 Case Else
                     Byte1(&HE7)
-                    UInt16(If(longText(i), &HFFFF, 8000))
+                    UInt16(8000)
                     Bytes(TdsSession.Collation)
             End Select
             Bytes(UnicodeBVarChar(column.Key))
@@ -384,17 +359,15 @@ Friend Class Tokens
         For Each row In result.Rows
             Byte1(&HD1)
             For i As Integer = 0 To result.Columns.Count - 1
-                Value(result.Columns(i).Value, row(i), longText(i))
+                Value(result.Columns(i).Value, row(i))
             Next
         Next
     End Sub
 
-    Private Sub Value(ByVal type As SqlType, ByVal v As Object, ByVal isLong As Boolean)
+    Private Sub Value(ByVal type As SqlType, ByVal v As Object)
         If v Is Nothing Then
             If type <> SqlType.NVarChar Then
                 Byte1(0)
-            ElseIf isLong Then
-                Bytes(BitConverter.GetBytes(UInt64.MaxValue))
             Else
                 UInt16(&HFFFF)
             End If
@@ -410,9 +383,6 @@ Friend Class Tokens
             Case SqlType.Bit
                 Byte1(1)
                 Byte1(If(CBool(v), CByte(1), CByte(0)))
-            Case SqlType.Float
-                Byte1(8)
-                Bytes(BitConverter.GetBytes(CDbl(v)))
             Case SqlType.DateTime
                 Dim d = CDate(v)
                 Byte1(8)
@@ -420,17 +390,8 @@ Friend Class Tokens
                 Bytes(BitConverter.GetBytes(CUInt(Math.Round(d.TimeOfDay.TotalMilliseconds * 3 / 10))))
             Case Else
                 Dim data = Encoding.Unicode.GetBytes(CStr(v))
-                If isLong Then
-                    Bytes(BitConverter.GetBytes(CULng(data.Length)))
-                    If data.Length > 0 Then
-                        Int32(data.Length)
-                        Bytes(data)
-                    End If
-                    Int32(0)
-                Else
-                    UInt16(data.Length)
-                    Bytes(data)
-                End If
+                UInt16(data.Length)
+                Bytes(data)
         End Select
     End Sub
 End Class

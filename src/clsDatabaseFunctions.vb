@@ -315,8 +315,8 @@ Public Class clsDatabaseFunctions
         Catch sqle As SqlClient.SqlException
             Throw New Exception(sqle.Message)
         Finally
-            da.Dispose()
-            cn.Close()
+            If Not da Is Nothing Then da.Dispose()
+            If Not cn Is Nothing Then cn.Close()
         End Try
     End Function
 
@@ -338,6 +338,7 @@ Public Class clsDatabaseFunctions
             vwsamples.Fill(strNo, strName, strProjName, strLoc, dtStartDate, dtEndDate)
 
         Catch expt As Exception
+            vwsamples = Nothing
             clsUtility.WriteToLogFile("SampleSearch", expt.Message)
         End Try
         Return vwsamples

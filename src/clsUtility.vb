@@ -32,6 +32,13 @@ Public Class clsUtility
         Return strTempText
     End Function
 
+    ' A field of the label data file: in double quotes, with inner quotes doubled, when it holds
+    ' a comma, a quote or a line break, so the label program reads it as one column.
+    Public Shared Function CsvField(ByVal strText As String) As String
+        If strText.IndexOfAny({","c, """"c, ControlChars.Cr, ControlChars.Lf}) < 0 Then Return strText
+        Return """" & strText.Replace("""", """""") & """"
+    End Function
+
     Public Shared Function ReadFromExcel(ByVal strTextFileName As String) As DataSet
         Dim dsTemp As DataSet = Nothing
         Try

@@ -84,6 +84,7 @@ Public Class frmDBConnect
                 Next
             Catch ex As Exception
                 strErr = ex.Message
+                MessageBox.Show("DB Connect (Databases) - " & strErr)
             End Try
 
         End If

@@ -330,13 +330,13 @@ Public Class frmImport
     'Show the Import Result
     Private Sub SetResultText(ByVal strText As String)
         Me.ulblResult.Text = strText
-        ' The timer toggles on each call: if it is already running it is stopped, otherwise it is
-        ' started. The Tick handler stops the timer before calling here with "", so that call
+        ' Each call starts the timer afresh: if it is already running it is restarted, otherwise it
+        ' is started. The Tick handler stops the timer before calling here with "", so that call
         ' lands in the start branch, and only the empty-text check below stops it again. Keep
         ' Tick's Stop ahead of its call to this method.
         If Me.tmrResult.Enabled Then
             Me.tmrResult.Stop()
-            Me.tmrResult.Enabled = False
+            Me.tmrResult.Start()
         Else
             Me.tmrResult.Enabled = True
             Me.tmrResult.Start()

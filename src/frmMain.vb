@@ -177,6 +177,7 @@ Public Class frmMain
     Private Function SelectLabelFormat() As DialogResult
         Dim frmSelect = New frmLabelFormat(False)
         Dim result = frmSelect.ShowDialog
+        frmSelect.Dispose()
         Return result
     End Function
 
@@ -261,6 +262,7 @@ Public Class frmMain
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         Dim frmAboutBox As Form = New frmAbout
         frmAboutBox.ShowDialog()
+        frmAboutBox.Dispose()
     End Sub
 
     Private Sub LogOutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogOutToolStripMenuItem.Click
@@ -273,6 +275,7 @@ Public Class frmMain
 
         'Shows logIn Form
         frmLogin.ShowDialog()
+        frmLogin.Dispose()
 
         'g_intLogInResult set by frmLogin
         If g_intLogInResult > 0 Then

@@ -156,7 +156,7 @@ Public Class frmProject
         ulblResult.Text = strText
         If tmrResult.Enabled = True Then 'Reset the timer if call more than once
             tmrResult.Stop()
-            tmrResult.Enabled = False
+            tmrResult.Start()
         Else
             tmrResult.Enabled = True
             tmrResult.Start()
@@ -226,8 +226,8 @@ Public Class frmProject
                     ' Reads the ID by column position, while other handlers read
                     ' Cells("ProjectID"). Both agree only while the query returns the ID as its
                     ' first column.
-                    intProjectID = CInt(gridUserNav.ActiveRow.Cells(0).Value)
-                    If clsDatabaseFunctions.ProjectDelete(intProjectID) = True Then
+                    Dim intDeleteProjectID As Integer = CInt(gridUserNav.ActiveRow.Cells(0).Value)
+                    If clsDatabaseFunctions.ProjectDelete(intDeleteProjectID) = True Then
                         SetResultText("Project Deleted")
                         ClearInsertText()
                         PopulateDG(utxtSearchProjName.Text, utxtSearchProjNo.Text, uchkSearchIsActive.Checked)
@@ -378,8 +378,8 @@ Public Class frmProject
             result = MsgBox("Are you sure to delete this Project?", MsgBoxStyle.YesNo, "Delete User")
             If result = 6 Then  ' if "YES" button is clicked
                 ' Uses the same positional ID read as the Delete menu item.
-                intProjectID = CInt(gridUserNav.ActiveRow.Cells(0).Value)
-                If clsDatabaseFunctions.ProjectDelete(intProjectID) = True Then
+                Dim intDeleteProjectID As Integer = CInt(gridUserNav.ActiveRow.Cells(0).Value)
+                If clsDatabaseFunctions.ProjectDelete(intDeleteProjectID) = True Then
                     SetResultText("Project Deleted")
                     ClearInsertText()
                     PopulateDG(utxtSearchProjName.Text, utxtSearchProjNo.Text, uchkSearchIsActive.Checked)
@@ -501,8 +501,8 @@ Public Class frmProject
                 Dim result As Integer = MsgBox("Are you sure to delete this Project?", MsgBoxStyle.YesNo, "Delete User")
                 If result = 6 Then  ' if "YES" button is clicked
                     ' Uses the same positional ID read as the Delete menu item.
-                    intProjectID = CInt(gridUserNav.ActiveRow.Cells(0).Value)
-                    If clsDatabaseFunctions.ProjectDelete(intProjectID) = True Then
+                    Dim intDeleteProjectID As Integer = CInt(gridUserNav.ActiveRow.Cells(0).Value)
+                    If clsDatabaseFunctions.ProjectDelete(intDeleteProjectID) = True Then
                         SetResultText("Project Deleted")
                         ClearInsertText()
                         PopulateDG(utxtSearchProjName.Text, utxtSearchProjNo.Text, uchkSearchIsActive.Checked)

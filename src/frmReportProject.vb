@@ -101,6 +101,7 @@ Public Class frmReportProject
         frm.Text = "Project - Select Only Mode"
         ' ShowDialog blocks this form until the project list closes.
         frm.ShowDialog()
+        frm.Dispose()
 
     End Sub
 End Class

@@ -118,13 +118,14 @@ Public Class frmReportViewer
 
 
             ' Only the first table is handed to the report. An unmatched report name leaves
-            ' dsPrintList as Nothing, and the resulting exception is only logged.
+            ' dsPrintList as Nothing, and the resulting exception is logged and shown.
             cryRpt.SetDataSource(dsPrintList.Tables(0))
             Me.crystalRptVw.ReportSource = cryRpt
             Me.crystalRptVw.Refresh()
         Catch ex As Exception
-            ' Failures are only logged, so the form still opens with an empty viewer.
+            ' Failures are logged and shown; the form still opens with an empty viewer.
             clsUtility.WriteToLogFile("LoadReport", ex.Message)
+            MessageBox.Show("Load Report - " & ex.Message)
         End Try
     End Sub
 End Class

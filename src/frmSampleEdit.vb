@@ -126,6 +126,7 @@ Public Class frmSampleEdit
     Private Function SelectLabelFormat() As DialogResult
         Dim f As New frmLabelFormat(True)
         Dim dlg As DialogResult = f.ShowDialog
+        f.Dispose()
 
         Return dlg
 
@@ -214,12 +215,12 @@ Public Class frmSampleEdit
 
     Private Sub SetResultText(ByVal strText As String)
         Me.ulblResult.Text = strText
-        ' If the timer is already running, a new message stops it. If it is stopped, the message
-        ' starts it. The tick passes an empty string, which always stops the timer, so a message
-        ' is cleared about one second (Interval 1000) after it starts the timer.
+        ' If the timer is already running, a new message restarts it. If it is stopped, the
+        ' message starts it. The tick passes an empty string, which always stops the timer, so a
+        ' message is cleared about one second (Interval 1000) after the last one.
         If tmrResult.Enabled = True Then
             tmrResult.Stop()
-            tmrResult.Enabled = False
+            tmrResult.Start()
         Else
             tmrResult.Enabled = True
             tmrResult.Start()
@@ -334,6 +335,7 @@ Public Class frmSampleEdit
     Private Sub ubtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnSave.Click
         Dim ds As New DataSet
         Dim blnFlag As Boolean = True
+        Dim blnLabelSaved As Boolean = False
         Dim objLoc As New clsLocation(Me.utxtSampleLocAA.Text, Me.utxtSampleLocTN.Text, _
                                           Me.utxtSampleLocRN.Text, Me.utxtSampleLocCN.Text, _
                                           Me.utxtSampleLocVN.Text)
@@ -367,7 +369,7 @@ Public Class frmSampleEdit
 
                             ' The date passed is today at midnight, since the short date string
                             ' has no time part.
-                            SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
+                            blnLabelSaved = SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
                                              strParentNo, objLoc, _
                                              cbxProjectName.Text, _
                                                                     utxtSampleBarcode.Text, _
@@ -400,7 +402,7 @@ Public Class frmSampleEdit
                                                                     clsGlobal.g_CurrentUser.ID, Not uchkIsActive.Checked) Then
 
 
-                            SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
+                            blnLabelSaved = SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
                                              strParentNo, objLoc, _
                                                                     cbxProjectName.Text, _
                                                                     utxtSampleBarcode.Text, _
@@ -427,7 +429,7 @@ Public Class frmSampleEdit
                                                                         Today, _
                                                                         clsGlobal.g_CurrentUser.ID, Not uchkIsActive.Checked) Then
 
-                                SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
+                                blnLabelSaved = SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
                                              strParentNo, objLoc, _
                                                                         cbxProjectName.Text, _
                                                                         utxtSampleBarcode.Text, _
@@ -473,22 +475,22 @@ Public Class frmSampleEdit
                 ' After any successful save the form goes back to Create, so the next save inserts
                 ' a new sample. It does not update the one just edited.
                 mode = FormMode.Create
-                ' The label data file now holds this sample, so printing becomes possible. The
-                ' button starts disabled and only a successful save enables it.
-                Me.ubtnPrintLabel.Enabled = True
+                ' Printing becomes possible once the label data file holds this sample. The button
+                ' starts disabled and only a save that wrote the file enables it.
+                Me.ubtnPrintLabel.Enabled = blnLabelSaved
             End If
 
 
         Catch ex As Exception
+            SetResultText("Error!Not saved")
             WriteToLogFile("Save(Edit)", ex.Message)
 
         End Try
     End Sub
 
     ''' <summary>
-    ''' Writes a one-record CSV (a header line and one data line) that label printing reads. Values
-    ''' are written as they are, with no quoting. Returns False if writing throws; the error goes to
-    ''' the log.
+    ''' Writes a one-record CSV (a header line and one data line) that label printing reads. A value
+    ''' that holds a comma is quoted. Returns False if writing throws; the error goes to the log.
     ''' </summary>
     Public Function SaveSampleToFile(ByVal FullPath As String, ByVal strNo As String, ByVal strName As String, ByVal strParentNo As String, ByVal objLoc As clsLocation, _
                                 ByVal strProjName As String, ByVal strBarcode As String, ByVal strNotes As String, ByVal dtDate As Date, ByVal strUserName As String) As Boolean
@@ -508,8 +510,8 @@ Public Class frmSampleEdit
             writer.WriteLine("Barcode,SampleNo,Name,ParentNo,Date,Location,Notes,ProjectName,UserName")
             ' The location is joined as AA-TN-RN-CN-VN, e.g. "01-02-03-04-05". The date is written
             ' in the current culture's format.
-            writer.WriteLine(strBarcode & "," & strNo & "," & strName & "," & strParentNo & "," & dtDate & "," & _
-                             objLoc.AA & "-" & objLoc.TN & "-" & objLoc.RN & "-" & objLoc.CN & "-" & objLoc.VN & "," & strNotes & "," & strProjName & "," & strUserName)
+            writer.WriteLine(CsvField(strBarcode) & "," & CsvField(strNo) & "," & CsvField(strName) & "," & CsvField(strParentNo) & "," & dtDate & "," & _
+                             CsvField(objLoc.AA & "-" & objLoc.TN & "-" & objLoc.RN & "-" & objLoc.CN & "-" & objLoc.VN) & "," & CsvField(strNotes) & "," & CsvField(strProjName) & "," & CsvField(strUserName))
             writer.Close()
 
             blnRes = True
@@ -567,6 +569,7 @@ Public Class frmSampleEdit
         f.WindowState = Windows.Forms.FormWindowState.Normal
         f.Text = "Project - Select Only Mode"
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub ubtnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnExit.Click
@@ -583,6 +586,7 @@ Public Class frmSampleEdit
         ' The search runs before the dialog opens, so the list is already filled when it appears.
         f.RunDefaultSearch()
         f.ShowDialog()
+        f.Dispose()
     End Sub
 
     Private Sub gridUserNav_AfterCellActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles gridUserNav.AfterCellActivate

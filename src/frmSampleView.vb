@@ -137,8 +137,8 @@ Public Class frmSampleView
         Dim objData As System.Data.DataTable = Nothing
         Dim dSet As New System.Data.DataSet("Sample")
 
-        ' Any failure is logged and swallowed, and the grid keeps whatever the failing step left
-        ' in it.
+        ' Any failure is shown and logged, and the grid keeps whatever the failing step left in
+        ' it.
         Try
             ' The date-enable flag is passed along so the dates given here are used only when it
             ' is checked.
@@ -166,6 +166,8 @@ Public Class frmSampleView
 
                 End If
             Else
+                ' A search that finds rows ends the scan too, so a later typed search opens nothing.
+                m_blnScannerIsActive = False
                 Me.ugridNav.Visible = True
                 Me.uexplerRightMenu.Groups("General").Items("Export").Settings.Enabled = Infragistics.Win.DefaultableBoolean.True
                 Me.uexplerRightMenu.Groups("General").Items("Print Labels").Settings.Enabled = Infragistics.Win.DefaultableBoolean.True
@@ -183,6 +185,7 @@ Public Class frmSampleView
             Me.utxtBarcode.SelectAll()
 
         Catch ex As Exception
+            SetResultText("Error Search!")
             clsUtility.WriteToLogFile("PopulateDG(SampleView)", ex.Message & "++++++" & ex.StackTrace)
         End Try
     End Sub
@@ -242,11 +245,11 @@ Public Class frmSampleView
     ''' <remarks>SetResultText</remarks>
     Private Sub SetResultText(ByVal strText As String)
         Me.ulblResult.Text = strText
-        ' This toggles the timer. A call while the timer runs stops it, so that message stays
-        ' until the next call. Otherwise it starts the 2000 ms countdown.
+        ' A call while the timer runs restarts it, so each message gets the full 2000 ms
+        ' countdown.
         If Me.tmrResult.Enabled Then
             tmrResult.Stop()
-            Me.tmrResult.Enabled = False
+            tmrResult.Start()
         Else
             Me.tmrResult.Enabled = True
             tmrResult.Start()
@@ -335,9 +338,9 @@ Public Class frmSampleView
 
                 While rEnumerator.MoveNext
                     row = rEnumerator.Current()
-                    ' Fields are joined with bare commas. Value.ToString turns DBNull into an
-                    ' empty field.
-                    objFile.WriteLine(row.Cells("SampleBarCode").Value.ToString & "," & row.Cells("SampleNo").Value.ToString & "," & row.Cells("SampleName").Value.ToString & "," & row.Cells("SampleParentNo").Value.ToString & "," & row.Cells("SampleDate").Value.ToString & "," & row.Cells("SampleLocation").Value.ToString & "," & row.Cells("SampleNotes").Value.ToString & "," & row.Cells("ProjectName").Value.ToString & "," & row.Cells("UserName").Value.ToString)
+                    ' Fields are joined with commas, each quoted where it holds one. Value.ToString
+                    ' turns DBNull into an empty field.
+                    objFile.WriteLine(clsUtility.CsvField(row.Cells("SampleBarCode").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleNo").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleName").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleParentNo").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleDate").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleLocation").Value.ToString) & "," & clsUtility.CsvField(row.Cells("SampleNotes").Value.ToString) & "," & clsUtility.CsvField(row.Cells("ProjectName").Value.ToString) & "," & clsUtility.CsvField(row.Cells("UserName").Value.ToString))
 
                 End While
             End If
@@ -347,6 +350,7 @@ Public Class frmSampleView
 
 
         Catch ex As Exception
+            SetResultText("Error! Labels not printed")
             clsUtility.WriteToLogFile("PrintLabelForSelected", ex.Message)
 
 
@@ -357,8 +361,9 @@ Public Class frmSampleView
 
     Private Function SelectLabelFormat() As DialogResult
         ' Modal dialog. Labels print only when it returns OK.
-        Dim frm As New frmLabelFormat(True)
-        Return frm.ShowDialog()
+        Using frm As New frmLabelFormat(True)
+            Return frm.ShowDialog()
+        End Using
 
     End Function
 
@@ -620,13 +625,14 @@ Public Class frmSampleView
         frmProject.Text = "Project - Select Only Mode"
         ' Modal project picker in Select mode, with this form passed as its owner argument.
         frmProject.ShowDialog()
+        frmProject.Dispose()
     End Sub
 
     Private Sub SelectMnuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectMnuItem.Click
 
         ' This item stays in the menu only in Select mode, since Load removes it otherwise.
-        ' frmParent must then be a frmSampleEdit, and a row must be active.
-        If Not Me.gridUserNav.ActiveRow.Cells("SampleNo").Value Is Nothing Then
+        ' frmParent must then be a frmSampleEdit. Without an active row it only closes.
+        If Not Me.gridUserNav.ActiveRow Is Nothing AndAlso Not Me.gridUserNav.ActiveRow.Cells("SampleNo").Value Is Nothing Then
             CType(frmParent, frmSampleEdit).cbxSampleParentNo.Text = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value
         End If
 
@@ -694,7 +700,7 @@ Public Class frmSampleView
                     End If
 
                 Case "Select"
-                    If Not Me.gridUserNav.ActiveRow.Cells("SampleNo").Value Is Nothing Then
+                    If Not Me.gridUserNav.ActiveRow Is Nothing AndAlso Not Me.gridUserNav.ActiveRow.Cells("SampleNo").Value Is Nothing Then
                         If frmParent.GetType Is My.Forms.frmSampleEdit.GetType Then
                             CType(frmParent, frmSampleEdit).cbxSampleParentNo.Text = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value
                         End If

@@ -130,7 +130,7 @@ Public Class frmUser
         Me.ulblResult.Text = strText
         If Me.tmrResult.Enabled Then
             Me.tmrResult.Stop()
-            Me.tmrResult.Enabled = False
+            Me.tmrResult.Start()
         Else
             Me.tmrResult.Enabled = True
             Me.tmrResult.Start()
@@ -229,6 +229,7 @@ Public Class frmUser
                 mode = clsGlobal.FormMode.Create
             End If
         Catch ex As Exception
+            SetResultText("Error!Not saved")
             clsUtility.WriteToLogFile("Save(User)", ex.Message)
         End Try
     End Sub
@@ -248,8 +249,8 @@ Public Class frmUser
                 intBtnClick = MsgBox("Are you sure to delete this User?", MsgBoxStyle.YesNo, "Delete User")
                 If intBtnClick = MsgBoxResult.Yes Then
                     'Here call data access Delete function
-                    intUserID = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
-                    If clsDatabaseFunctions.UserDelete(intUserID) Then
+                    Dim intDeleteUserID As Integer = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
+                    If clsDatabaseFunctions.UserDelete(intDeleteUserID) Then
                         SetResultText("Deleted User")
                         ClearInsertText()
                         PopulateDG(Me.utxtSearchUserName.Text, Me.utxtSearchUserNo.Text, uchkSearchIsActive.Checked)
@@ -354,8 +355,8 @@ Public Class frmUser
                 intBtnClick = MsgBox("Are you sure to delete this User?", MsgBoxStyle.YesNo, "Delete User")
                 If intBtnClick = MsgBoxResult.Yes Then
                     'Here call data access Delete function
-                    intUserID = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
-                    If clsDatabaseFunctions.UserDelete(intUserID) Then
+                    Dim intDeleteUserID As Integer = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
+                    If clsDatabaseFunctions.UserDelete(intDeleteUserID) Then
                         SetResultText("Deleted User")
                         ClearInsertText()
                         PopulateDG(Me.utxtSearchUserName.Text, Me.utxtSearchUserNo.Text, uchkSearchIsActive.Checked)
@@ -422,9 +423,9 @@ Public Class frmUser
                 If Not Me.gridUserNav.ActiveRow Is Nothing Then
                     intBtnClick = MsgBox("Are you sure to delete this User?", MsgBoxStyle.YesNo, "Delete User")
                     If intBtnClick = MsgBoxResult.Yes Then
-                        intUserID = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
+                        Dim intDeleteUserID As Integer = CType(Me.gridUserNav.ActiveRow.Cells(0).Value, Integer)
 
-                        If clsDatabaseFunctions.UserDelete(intUserID) Then
+                        If clsDatabaseFunctions.UserDelete(intDeleteUserID) Then
                             SetResultText("Deleted User")
                             ClearInsertText()
                             PopulateDG(Me.utxtSearchUserName.Text, Me.utxtSearchUserNo.Text, uchkSearchIsActive.Checked)

@@ -30,7 +30,7 @@ Public Class ucGridNavigation
         InitializeComponent()
 
         'Add any initialization after the InitializeComponent() call.
-        Me.grid = grid
+        Me.MyGrid = grid
     End Sub
 
     Private Sub btnGridStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGridStart.Click

@@ -24,7 +24,7 @@ Public Class LabelTests
         clsDatabaseFunctions.ProjectInsert("P1", "Alpha", True)
         Dim id = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
         For Each no In {"S-1", "S-2", "S-3"}
-            clsDatabaseFunctions.SampleInsert(no, "Name " & no, New clsLocation("01", "02", "03", "04", "05"), id, -1, "BC" & no, "n", Today, 1, True)
+            clsDatabaseFunctions.SampleInsert(no, "Name, " & no, New clsLocation("01", "02", "03", "04", "05"), id, -1, "BC" & no, "n", Today, 1, True)
         Next
     End Sub
 
@@ -67,7 +67,7 @@ Public Class LabelTests
         view.InsertMnuItm.PerformClick()
         Dim edit = Application.OpenForms.OfType(Of frmSampleEdit).Single()
         edit.utxtSampleNo.Text = "S-9"
-        edit.utxtSampleName.Text = "Plasma"
+        edit.utxtSampleName.Text = "Plasma, 2 ml"
         For Each box In {edit.utxtSampleLocAA, edit.utxtSampleLocTN, edit.utxtSampleLocRN, edit.utxtSampleLocCN, edit.utxtSampleLocVN}
             box.Text = "07"
         Next
@@ -84,7 +84,7 @@ Public Class LabelTests
         Equal(program, g_strBarTenderPath, "label program asked for")
         Equal(Format, clsAppconfigSettings.ReadSetting("CurrentLabelFormat"), "chosen format")
         Dim text = Printed(1)
-        Check(text.Contains("*BC-9*") AndAlso text.Contains("Sample S-9  Plasma") AndAlso text.Contains("Location 07-07-07-07-07"), "label: " & text)
+        Check(text.Contains("*BC-9*") AndAlso text.Contains("Sample S-9  Plasma, 2 ml") AndAlso text.Contains("Location 07-07-07-07-07") AndAlso text.Contains("Project Alpha  User Administrator"), "label: " & text)
     End Sub
 
     ''' <summary>Job 14: the selected rows are printed; with none selected a message and no label.</summary>
@@ -101,6 +101,6 @@ Public Class LabelTests
         Answer(AddressOf ChooseFirstFormat)
         ClickItem(view.uexplerRightMenu, "Print Labels")
         Dim text = Printed(2)
-        Check(text.Contains("*BCS-1*") AndAlso text.Contains("*BCS-3*") AndAlso Not text.Contains("*BCS-2*"), "labels: " & text)
+        Check(text.Contains("*BCS-1*") AndAlso text.Contains("*BCS-3*") AndAlso Not text.Contains("*BCS-2*") AndAlso text.Contains("Sample S-3  Name, S-3") AndAlso text.Contains("Project Alpha  User Administrator"), "labels: " & text)
     End Sub
 End Class

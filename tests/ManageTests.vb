@@ -9,7 +9,11 @@ Public Class ManageTests
         Return Application.OpenForms.OfType(Of T).Single()
     End Function
 
-    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused; a save after an update adds.</summary>
+    Private Function Row(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal column As String, ByVal value As String) As Infragistics.Win.UltraWinGrid.UltraGridRow
+        Return grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells(column).Value.ToString() = value)
+    End Function
+
+    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused; a refused delete keeps the edit on its project; a save after an update adds.</summary>
     Public Sub ManageProjects()
         Dim frm = Open(Of frmProject)("Manage Projects")
         frm.utxtProjNo.Text = "P-1"
@@ -21,35 +25,32 @@ Public Class ManageTests
         frm.uchkIsActive.Checked = True
         frm.ubtnSave.PerformClick()
         Equal(1, Sql("SELECT * FROM Project").Rows.Count, "projects after a duplicate")
+        clsDatabaseFunctions.ProjectInsert("P-9", "Used", True)
+        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), CInt(Sql("SELECT ProjectID FROM Project WHERE ProjectNo = 'P-9'").Rows(0)(0)), -1, "B", "N", Today, 1, True)
         frm.uchkSearchIsActive.Checked = True
         frm.ubtnSearch.PerformClick()
-        Equal(1, frm.gridUserNav.Rows.Count, "active projects")
-        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        Equal(2, frm.gridUserNav.Rows.Count, "active projects")
+        frm.gridUserNav.ActiveRow = Row(frm.gridUserNav, "ProjectNo", "P-1")
         frm.UpdateMnuItm.PerformClick()
         Equal("Alpha", frm.utxtProjName.Text, "name filled for edit")
+        frm.gridUserNav.ActiveRow = Row(frm.gridUserNav, "ProjectNo", "P-9")
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(2, Sql("SELECT * FROM Project").Rows.Count, "a project in use is kept")
         frm.utxtProjName.Text = "Beta"
         frm.ubtnSave.PerformClick()
-        Equal("Beta", Sql("SELECT ProjectName FROM Project").Rows(0)(0), "edited name")
+        Equal("Beta", Sql("SELECT ProjectName FROM Project WHERE ProjectNo = 'P-1'").Rows(0)(0), "edited name")
         frm.utxtProjNo.Text = "P-2"
         frm.utxtProjName.Text = "Gamma"
         frm.ubtnSave.PerformClick()
-        Equal(2, Sql("SELECT * FROM Project").Rows.Count, "projects after a new one following an update")
-        Sql("DELETE FROM Project WHERE ProjectNo = 'P-2'")
-        Dim id = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
-        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), id, -1, "B", "N", Today, 1, True)
-        frm.ubtnSearch.PerformClick()
-        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
+        Equal(3, Sql("SELECT * FROM Project").Rows.Count, "projects after a new one following an update")
+        frm.gridUserNav.ActiveRow = Row(frm.gridUserNav, "ProjectNo", "P-2")
         Answer("Yes")
         frm.DeleteMnuItem.PerformClick()
-        Equal(1, Sql("SELECT * FROM Project").Rows.Count, "a project in use is kept")
-        Sql("DELETE FROM Sample")
-        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
-        Answer("Yes")
-        frm.DeleteMnuItem.PerformClick()
-        Equal(0, Sql("SELECT * FROM Project").Rows.Count, "deleted")
+        Equal(0, Sql("SELECT * FROM Project WHERE ProjectNo = 'P-2'").Rows.Count, "deleted")
     End Sub
 
-    ''' <summary>Job 17: add, search, edit, delete users; duplicates and users in use refused; "logged in as".</summary>
+    ''' <summary>Job 17: add, search, edit, delete users; duplicates and users in use refused; a refused delete keeps the edit on its user; a save after an update adds; "logged in as".</summary>
     Public Sub ManageUsers()
         Dim frm = Open(Of frmUser)("Manage Users")
         Check(frm.ulblLogInAs.Text.Contains("Administrator"), "logged in as")
@@ -70,22 +71,24 @@ Public Class ManageTests
         Equal(1, frm.gridUserNav.Rows.Count, "found")
         frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows(0)
         frm.UpdateMnuItm.PerformClick()
+        clsDatabaseFunctions.ProjectInsert("P", "P", True)
+        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0)), -1, "B", "N", Today, 1, True)
+        frm.utxtSearchUserName.Text = ""
+        frm.ubtnSearch.PerformClick()
+        frm.gridUserNav.ActiveRow = Row(frm.gridUserNav, "UserNo", "1")
+        Answer("Yes")
+        frm.DeleteMnuItem.PerformClick()
+        Equal(1, Sql("SELECT * FROM [User] WHERE UserID = 1").Rows.Count, "a user in use is kept")
         frm.utxtUserName.Text = "Anna"
         frm.utxtPassword.Text = "pw2"
         frm.ubtnSave.PerformClick()
         Equal("Anna", Sql("SELECT UserName FROM [User] WHERE UserNo = '2'").Rows(0)(0), "edited")
-        frm.utxtSearchUserName.Text = ""
-        frm.ubtnSearch.PerformClick()
-        Dim admin = frm.gridUserNav.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("UserNo").Value.ToString() = "1")
-        Dim projectID = 0
-        clsDatabaseFunctions.ProjectInsert("P", "P", True)
-        projectID = CInt(Sql("SELECT ProjectID FROM Project").Rows(0)(0))
-        clsDatabaseFunctions.SampleInsert("S-1", "Blood", New clsLocation("1", "2", "3", "4", "5"), projectID, -1, "B", "N", Today, 1, True)
-        frm.gridUserNav.ActiveRow = admin
-        Answer("Yes")
-        frm.DeleteMnuItem.PerformClick()
-        Equal(1, Sql("SELECT * FROM [User] WHERE UserID = 1").Rows.Count, "a user in use is kept")
-        frm.gridUserNav.ActiveRow = frm.gridUserNav.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells("UserNo").Value.ToString() = "2")
+        frm.utxtUserNo.Text = "3"
+        frm.utxtUserName.Text = "Cy"
+        frm.utxtPassword.Text = "pw"
+        frm.ubtnSave.PerformClick()
+        Equal(3, Sql("SELECT * FROM [User]").Rows.Count, "users after a new one following an update")
+        frm.gridUserNav.ActiveRow = Row(frm.gridUserNav, "UserNo", "2")
         Answer("Yes")
         frm.DeleteMnuItem.PerformClick()
         Equal(0, Sql("SELECT * FROM [User] WHERE UserNo = '2'").Rows.Count, "deleted")

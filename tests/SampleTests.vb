@@ -52,13 +52,17 @@ Public Class SampleTests
         Equal("Invalid Date: Start Date can not be greater than End Date!", String.Join(";", Messages), "message")
     End Sub
 
-    ''' <summary>Job 7: a scanned barcode that is found is listed; one not found opens a new sample with it.</summary>
+    ''' <summary>Job 7: a scanned barcode that is found is listed, and a typed search after it opens nothing; one not found opens a new sample with it.</summary>
     Public Sub ScanBarcode()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"), barcode:="BC-1")
         view = OpenSamples()
         view.utxtBarcode.Text = "BC-1"
         PressKey(view.utxtBarcode, Keys.Enter)
         Equal(1, view.gridUserNav.Rows.Count, "rows for a known barcode")
+        view.utxtSearchSampleNo.Text = "none"
+        view.ubtnSearch.PerformClick()
+        Equal(0, Application.OpenForms.OfType(Of frmSampleEdit).Count(), "sample entries after a typed search")
+        view.utxtSearchSampleNo.Text = ""
         view.utxtBarcode.Text = "BC-NEW"
         PressKey(view.utxtBarcode, Keys.Enter)
         Equal("BC-NEW", EditForm().utxtSampleBarcode.Text, "barcode of the new sample")
@@ -155,12 +159,20 @@ Public Class SampleTests
         Equal(1, Sql("SELECT * FROM Sample").Rows.Count, "child deleted")
     End Sub
 
-    ''' <summary>Job 11: the parent search lists samples in Select mode; Select puts the number into the parent box.</summary>
+    ''' <summary>Job 11: the parent search lists samples in Select mode; Select puts the number into the parent box, or with no row only closes.</summary>
     Public Sub PickParentSample()
         SeedSample("S-1", "Parent", SeedProject("P1", "Alpha"))
         view = OpenSamples()
         view.InsertMnuItm.PerformClick()
         Dim edit = EditForm()
+        Answer(Sub(dialog)
+                   Dim list = DirectCast(dialog, frmSampleView)
+                   list.utxtSearchSampleNo.Text = "none"
+                   list.ubtnSearch.PerformClick()
+                   list.SelectMnuItem.PerformClick()
+               End Sub)
+        edit.ubtnSearchParent.PerformClick()
+        Equal("", edit.cbxSampleParentNo.Text & String.Join(";", Messages), "parent number and messages with no row")
         Answer(Sub(dialog)
                    Dim list = DirectCast(dialog, frmSampleView)
                    list.ubtnSearch.PerformClick()

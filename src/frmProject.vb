@@ -245,7 +245,7 @@ Public Class frmProject
     '// Menu Item Select Click
     Private Sub SelectMnuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectMnuItem.Click
         Try
-            If Not gridUserNav.ActiveRow.Cells("ProjectID").Value Is Nothing Then
+            If Not gridUserNav.ActiveRow Is Nothing AndAlso Not gridUserNav.ActiveRow.Cells("ProjectID").Value Is Nothing Then
                 ' Exact type comparison: a subclass of these forms does not match, and then no
                 ' value is passed back.
                 If frmParent.GetType Is frmSampleView.GetType() Then    'If frmSampleView

@@ -27,7 +27,7 @@ Public Class ImportTests
         Return Application.OpenForms.OfType(Of frmImport).Single()
     End Function
 
-    ''' <summary>Job 21: users, projects and samples are previewed, confirmed and stored.</summary>
+    ''' <summary>Users, projects and samples are previewed, confirmed and stored.</summary>
     Public Sub ImportFromExcel()
         Dim frm = OpenImport()
 

@@ -60,7 +60,7 @@ Public Class LabelTests
         Check(clsAppconfigSettings.ReadSetting("LabelFormatList") Is Nothing, "removed")
     End Sub
 
-    ''' <summary>Job 15: a saved sample's Print Label prints its label with the chosen format.</summary>
+    ''' <summary>A saved sample's Print Label prints its label with the chosen format.</summary>
     Public Sub PrintLabelOfSavedSample()
         Seed()
         Dim view = OpenSamples()
@@ -87,7 +87,7 @@ Public Class LabelTests
         Check(text.Contains("*BC-9*") AndAlso text.Contains("Sample S-9  Plasma, 2 ml") AndAlso text.Contains("Location 07-07-07-07-07") AndAlso text.Contains("Project Alpha  User Administrator"), "label: " & text)
     End Sub
 
-    ''' <summary>Job 14: the selected rows are printed; with none selected a message and no label.</summary>
+    ''' <summary>The selected rows are printed; with none selected a message and no label.</summary>
     Public Sub PrintLabelsForSelectedSamples()
         Seed()
         Dim view = OpenSamples()

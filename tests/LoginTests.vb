@@ -2,7 +2,7 @@ Imports STS
 
 Public Class LoginTests
     ''' <summary>
-    ''' Job 1: without a stored connection the screen lists this machine's server and its catalogs;
+    ''' Without a stored connection the screen lists this machine's server and its catalogs;
     ''' an empty field gets its message; Save writes a ConnectionString that the start's test accepts.
     ''' </summary>
     Public Sub ConnectionScreenSavesAWorkingConnection()
@@ -30,7 +30,7 @@ Public Class LoginTests
         End Try
     End Sub
 
-    ''' <summary>Job 2: an active user with the right password logs in.</summary>
+    ''' <summary>An active user with the right password logs in.</summary>
     Public Sub ActiveUserWithRightPasswordLogsIn()
         g_intLogInResult = -1
         g_CurrentUser = Nothing

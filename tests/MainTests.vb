@@ -1,5 +1,5 @@
 Public Class MainTests
-    ''' <summary>Job 4: Exit asks first; Cancel keeps the window open.</summary>
+    ''' <summary>Exit asks first; Cancel keeps the window open.</summary>
     Public Sub ExitAsksFirst()
         Dim main As New frmMain
         main.Show()
@@ -12,7 +12,7 @@ Public Class MainTests
         Check(Not main.Visible, "OK closes it")
     End Sub
 
-    ''' <summary>Job 5: the About box shows the values of the running program's assembly.</summary>
+    ''' <summary>The About box shows the values of the running program's assembly.</summary>
     Public Sub AboutShowsProgramValues()
         Dim main As New frmMain
         main.Show()
@@ -33,7 +33,7 @@ Public Class MainTests
         Check(program.GetCustomAttribute(Of Reflection.AssemblyDescriptionAttribute)().Description.StartsWith("Tracks lab samples"), "program description")
     End Sub
 
-    ''' <summary>Job 3: Log Out shows the login; a new login reloads the main window and its label formats once, Cancel ends it.</summary>
+    ''' <summary>Log Out shows the login; a new login reloads the main window and its label formats once, Cancel ends it.</summary>
     Public Sub LogOutAndInAgain()
         clsAppconfigSettings.WriteSetting("LabelFormatList", "C:/Labels/Vial.btw")
         Dim main As New frmMain

@@ -13,7 +13,7 @@ Public Class ManageTests
         Return grid.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells(column).Value.ToString() = value)
     End Function
 
-    ''' <summary>Job 16: add, search, edit and delete a project; a duplicate number and a project in use are refused; a refused delete keeps the edit on its project; a save after an update adds.</summary>
+    ''' <summary>Add, search, edit and delete a project; a duplicate number and a project in use are refused; a refused delete keeps the edit on its project; a save after an update adds.</summary>
     Public Sub ManageProjects()
         Dim frm = Open(Of frmProject)("Manage Projects")
         frm.utxtProjNo.Text = "P-1"
@@ -50,7 +50,7 @@ Public Class ManageTests
         Equal(0, Sql("SELECT * FROM Project WHERE ProjectNo = 'P-2'").Rows.Count, "deleted")
     End Sub
 
-    ''' <summary>Job 17: add, search, edit, delete users; duplicates and users in use refused; a refused delete keeps the edit on its user; a save after an update adds; "logged in as".</summary>
+    ''' <summary>Add, search, edit, delete users; duplicates and users in use refused; a refused delete keeps the edit on its user; a save after an update adds; "logged in as".</summary>
     Public Sub ManageUsers()
         Dim frm = Open(Of frmUser)("Manage Users")
         Check(frm.ulblLogInAs.Text.Contains("Administrator"), "logged in as")

@@ -22,7 +22,7 @@ Public Class ReportTests
         Return main
     End Function
 
-    ''' <summary>Job 18: one project, or all, in the viewer with its rows.</summary>
+    ''' <summary>One project, or all, in the viewer with its rows.</summary>
     Public Sub ProjectReport()
         Seed()
         ClickItem(OpenMain().uxplerMenu, "Project Report")
@@ -44,7 +44,7 @@ Public Class ReportTests
         Equal("Alpha", frm.cbxProject.Text, "project picked from the list")
     End Sub
 
-    ''' <summary>Job 19: all dates, or a range; a start after the end is refused.</summary>
+    ''' <summary>All dates, or a range; a start after the end is refused.</summary>
     Public Sub LocationReport()
         Seed()
         ClickItem(OpenMain().uxplerMenu, "Location Report")
@@ -64,7 +64,7 @@ Public Class ReportTests
         Equal(viewers, Application.OpenForms.OfType(Of frmReportViewer).Count(), "viewers after an invalid range")
     End Sub
 
-    ''' <summary>Job 20: samples with their parent numbers.</summary>
+    ''' <summary>Samples with their parent numbers.</summary>
     Public Sub TreeStructureReport()
         Seed()
         ClickItem(OpenMain().uxplerMenu, "Tree Structure Report")
@@ -72,7 +72,7 @@ Public Class ReportTests
         Check(line.StartsWith("S-1" & vbTab & "S-2"), "child row: " & line)
     End Sub
 
-    ''' <summary>Job 24: a missing report file leaves an empty viewer and a line in Log_dd-MM-yy.txt in the program folder.</summary>
+    ''' <summary>A missing report file leaves an empty viewer and a line in Log_dd-MM-yy.txt in the program folder.</summary>
     Public Sub MissingReportFileIsLogged()
         g_strReportFileName = "\Reports\missing.rpt"
         Dim viewer As New frmReportViewer

@@ -17,7 +17,7 @@ Public Class SampleTests
         Return Application.OpenForms.OfType(Of frmSampleEdit).Last()
     End Function
 
-    ''' <summary>Job 6: search by number, name and date range fills the grid; the bar reads "n of m".</summary>
+    ''' <summary>Search by number, name and date range fills the grid; the bar reads "n of m".</summary>
     Public Sub SearchSamplesFillsGridAndNavigation()
         Dim p = SeedProject("P1", "Alpha")
         SeedSample("S-100", "Blood", p)
@@ -52,7 +52,7 @@ Public Class SampleTests
         Equal("Invalid Date: Start Date can not be greater than End Date!", String.Join(";", Messages), "message")
     End Sub
 
-    ''' <summary>Job 7: a scanned barcode that is found is listed, and a typed search after it opens nothing; one not found opens a new sample with it.</summary>
+    ''' <summary>A scanned barcode that is found is listed, and a typed search after it opens nothing; one not found opens a new sample with it.</summary>
     Public Sub ScanBarcode()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"), barcode:="BC-1")
         view = OpenSamples()
@@ -68,7 +68,7 @@ Public Class SampleTests
         Equal("BC-NEW", EditForm().utxtSampleBarcode.Text, "barcode of the new sample")
     End Sub
 
-    ''' <summary>Job 8: insert a sample: saved, listed, label data written, Print Label enabled.</summary>
+    ''' <summary>Insert a sample: saved, listed, label data written, Print Label enabled.</summary>
     Public Sub AddSample()
         SeedProject("P1", "Alpha")
         view = OpenSamples()
@@ -116,7 +116,7 @@ Public Class SampleTests
         Equal(Color.Red, edit.utxtSampleNo.Appearance.BackColor, "duplicate number")
     End Sub
 
-    ''' <summary>Job 9: Update on a row fills the fields; saving writes it; a number of another sample is refused.</summary>
+    ''' <summary>Update on a row fills the fields; saving writes it; a number of another sample is refused.</summary>
     Public Sub EditSample()
         Dim p = SeedProject("P1", "Alpha")
         SeedSample("S-1", "Blood", p)
@@ -139,7 +139,7 @@ Public Class SampleTests
         Equal(1, Sql("SELECT * FROM Sample WHERE SampleNo = 'S-2'").Rows.Count, "number taken by another")
     End Sub
 
-    ''' <summary>Job 10: delete asks first; a sample with children is refused.</summary>
+    ''' <summary>Delete asks first; a sample with children is refused.</summary>
     Public Sub DeleteSample()
         Dim p = SeedProject("P1", "Alpha")
         SeedSample("S-1", "Parent", p)
@@ -159,7 +159,7 @@ Public Class SampleTests
         Equal(1, Sql("SELECT * FROM Sample").Rows.Count, "child deleted")
     End Sub
 
-    ''' <summary>Job 11: the parent search lists samples in Select mode; Select puts the number into the parent box, or with no row only closes.</summary>
+    ''' <summary>The parent search lists samples in Select mode; Select puts the number into the parent box, or with no row only closes.</summary>
     Public Sub PickParentSample()
         SeedSample("S-1", "Parent", SeedProject("P1", "Alpha"))
         view = OpenSamples()
@@ -183,7 +183,7 @@ Public Class SampleTests
         Equal("S-1", edit.cbxSampleParentNo.Text, "parent number")
     End Sub
 
-    ''' <summary>Job 12: the project search button opens the project list in Select mode and sets the project box.</summary>
+    ''' <summary>The project search button opens the project list in Select mode and sets the project box.</summary>
     Public Sub PickProject()
         SeedProject("P1", "Alpha")
         view = OpenSamples()
@@ -197,7 +197,7 @@ Public Class SampleTests
         Equal("Alpha", view.cbxSearchProjectName.Text, "project picked")
     End Sub
 
-    ''' <summary>Job 13: Export writes a real .xls with the grid's rows.</summary>
+    ''' <summary>Export writes a real .xls with the grid's rows.</summary>
     Public Sub ExportSamplesToExcel()
         SeedSample("S-1", "Blood", SeedProject("P1", "Alpha"))
         view = OpenSamples()

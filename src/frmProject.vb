@@ -14,8 +14,7 @@ Public Class frmProject
     ''' </summary>
     Private mode As clsGlobal.FormMode
     ''' <summary>
-    ''' Holds the ID that an update writes to. It is set from the row loaded into the edit fields
-    ''' and is also overwritten by each delete.
+    ''' Holds the ID that an update writes to. It is set from the row loaded into the edit fields.
     ''' </summary>
     Private intProjectID As Integer 'Database Project id
     Private frmParent As Form
@@ -84,7 +83,7 @@ Public Class frmProject
             ugridNav.Location = New Point(gridUserNav.Location.X, gridUserNav.Location.Y + gridUserNav.Height + 5)
 
             PopulateDG(utxtSearchProjName.Text, utxtSearchProjNo.Text, uchkSearchIsActive.Checked)
-            Dim result As Boolean = utxtSearchProjNo.Focus()
+            utxtSearchProjNo.Focus()
         Catch ex As Exception
             clsUtility.WriteToLogFile("Load(Proj)", ex.Message)
         End Try
@@ -111,12 +110,12 @@ Public Class frmProject
     End Function
 
     '// Populate data to the DataGrid
-    Private Sub PopulateDG(ByVal strUserName As String, ByVal strUserNo As String, ByVal blnIsActive As Boolean)
+    Private Sub PopulateDG(ByVal strProjName As String, ByVal strProjNo As String, ByVal blnIsActive As Boolean)
         Dim ds As DataSet = Nothing
         Try
             ' The query takes the number first and the name second, while PopulateDG takes the
             ' name first. Every caller passes name then number.
-            ds = clsDatabaseFunctions.ProjectGetDataSetByNoName(strUserNo, strUserName, blnIsActive)
+            ds = clsDatabaseFunctions.ProjectGetDataSetByNoName(strProjNo, strProjName, blnIsActive)
             gridUserNav.DataSource = ds
             gridUserNav.DataBind()
             ugridNav.MyGrid = gridUserNav
@@ -181,14 +180,13 @@ Public Class frmProject
         ' field.
         mode = clsGlobal.FormMode.Create
         ClearInsertText()
-        Dim result As Boolean = utxtProjNo.Focus()
+        utxtProjNo.Focus()
         utxtProjNo.Appearance.BackColor = Color.Red
     End Sub
 
     '// Menu Item Update Click
     Private Sub UpdateMnuItm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMnuItm.Click
         mode = clsGlobal.FormMode.Edit
-        Dim result As Boolean
         Try
             If Not gridUserNav.ActiveRow Is Nothing Then
                 ClearInsertText()
@@ -207,7 +205,7 @@ Public Class frmProject
                 Else
                     uchkIsActive.Checked = False
                 End If
-                result = utxtProjNo.Focus()
+                utxtProjNo.Focus()
             End If
         Catch ex As Exception
             clsUtility.WriteToLogFile("UpdtMnuItem(Proj)", ex.Message)
@@ -220,9 +218,8 @@ Public Class frmProject
         Try
             If Not gridUserNav.ActiveRow Is Nothing Then
                 result = MsgBox("Are you sure to delete this Project?", MsgBoxStyle.YesNo, "Delete Project")
-                ' 6 is the value of MsgBoxResult.Yes, so any other answer leaves the project in
-                ' place.
-                If result = 6 Then  ' if "YES" button is clicked
+                ' Any answer other than Yes leaves the project in place.
+                If result = MsgBoxResult.Yes Then
                     ' Reads the ID by column position, while other handlers read
                     ' Cells("ProjectID"). Both agree only while the query returns the ID as its
                     ' first column.
@@ -292,9 +289,8 @@ Public Class frmProject
     '// Button Save clicked
     Private Sub ubtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnSave.Click
         Dim result As Boolean
-        Dim dsTemp As New DataSet
+        Dim dsTemp As DataSet = Nothing
         Dim blnRun As Boolean = True
-        dsTemp = Nothing
         Try
             If ValidateInput() = True Then
                 If mode = clsGlobal.FormMode.Create Then 'Create mode
@@ -338,7 +334,7 @@ Public Class frmProject
                             End If
                         Else
                             SetResultText("Project Existed! Try again")
-                            Dim result1 As Boolean = utxtProjNo.Focus()
+                            utxtProjNo.Focus()
                             blnRun = False
                         End If
                     End If
@@ -356,7 +352,7 @@ Public Class frmProject
                 ' After an insert, focus returns to the number field so the next project can be
                 ' typed.
                 If mode = clsGlobal.FormMode.Create Then
-                    Dim resultNo As Boolean = utxtProjNo.Focus()
+                    utxtProjNo.Focus()
                 End If
                 ' Back in Create mode, as after Clear, so the next save adds a new project.
                 mode = clsGlobal.FormMode.Create
@@ -376,7 +372,7 @@ Public Class frmProject
         Dim result As Integer
         Try
             result = MsgBox("Are you sure to delete this Project?", MsgBoxStyle.YesNo, "Delete User")
-            If result = 6 Then  ' if "YES" button is clicked
+            If result = MsgBoxResult.Yes Then
                 ' Uses the same positional ID read as the Delete menu item.
                 Dim intDeleteProjectID As Integer = CInt(gridUserNav.ActiveRow.Cells(0).Value)
                 If clsDatabaseFunctions.ProjectDelete(intDeleteProjectID) = True Then
@@ -398,7 +394,6 @@ Public Class frmProject
 
     '// Double click in grid
     Private Sub gridUserNav_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridUserNav.DoubleClickRow
-        Dim result As Boolean
         Try
             ' In Select mode a double-click picks the project. Otherwise it loads the row for
             ' editing.
@@ -426,7 +421,7 @@ Public Class frmProject
                 Else
                     uchkIsActive.Checked = False
                 End If
-                result = utxtProjNo.Focus()
+                utxtProjNo.Focus()
             End If
         Catch ex As Exception
             clsUtility.WriteToLogFile("GridDblClick(Proj)", ex.Message)
@@ -488,7 +483,7 @@ Public Class frmProject
                     Else
                         uchkIsActive.Checked = False
                     End If
-                    Dim result As Boolean = utxtProjNo.Focus()
+                    utxtProjNo.Focus()
                 End If
             Catch ex As Exception
                 SetResultText("Error Delete!")
@@ -499,7 +494,7 @@ Public Class frmProject
         If e.KeyCode = Keys.Delete Then
             Try
                 Dim result As Integer = MsgBox("Are you sure to delete this Project?", MsgBoxStyle.YesNo, "Delete User")
-                If result = 6 Then  ' if "YES" button is clicked
+                If result = MsgBoxResult.Yes Then
                     ' Uses the same positional ID read as the Delete menu item.
                     Dim intDeleteProjectID As Integer = CInt(gridUserNav.ActiveRow.Cells(0).Value)
                     If clsDatabaseFunctions.ProjectDelete(intDeleteProjectID) = True Then

@@ -42,7 +42,7 @@ Public Class frmUser
         End If
 
         Me.gridUserNav.Size = New Size(Me.gridUserNav.Size.Width, Me.m_frmParent.Size.Height - Me.ugrpbxSearchUser.Height - 120)
-        Dim blnSetFocus As Boolean = Me.utxtSearchUserNo.Focus()
+        Me.utxtSearchUserNo.Focus()
         Me.ulblLogInAs.Text = "You are logged in as ' " & clsGlobal.g_CurrentUser.Name & " '"
         Me.ugridNav.MyGrid = gridUserNav
         Me.ugridNav.Location = New Point(Me.gridUserNav.Location.X, Me.gridUserNav.Location.Y + Me.gridUserNav.Height + 5)
@@ -169,10 +169,8 @@ Public Class frmUser
     Private Sub ubtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnSave.Click
 
         Dim blnSuccess As Boolean
-        Dim blnSetFocus As Boolean
-        Dim ds As New DataSet
+        Dim ds As DataSet = Nothing
         blnSuccess = True
-        ds = Nothing
         Try
             If ValidateInput() Then
                 If mode = clsGlobal.FormMode.Create Then
@@ -208,7 +206,7 @@ Public Class frmUser
                             End If
                         Else
                             SetResultText("User Existed! Try again")
-                            blnSetFocus = Me.utxtUserNo.Focus()
+                            Me.utxtUserNo.Focus()
                             blnSuccess = False
                         End If
 
@@ -223,7 +221,7 @@ Public Class frmUser
                 PopulateDG(Me.utxtSearchUserName.Text.Trim, Me.utxtSearchUserNo.Text, uchkSearchIsActive.Checked)
                 ClearInsertText()
                 If mode = clsGlobal.FormMode.Create Then
-                    blnSetFocus = Me.utxtUserNo.Focus()
+                    Me.utxtUserNo.Focus()
                 End If
                 ' Back in Create mode, as after Clear, so the next save adds a new user.
                 mode = clsGlobal.FormMode.Create
@@ -291,7 +289,7 @@ Public Class frmUser
                 Me.uchkIsActive.Checked = False
             End If
             Me.utxtPassword.Text = e.Row.Cells("UserPassword").Value.ToString
-            Dim blnSetFocus As Boolean = Me.utxtUserNo.Focus()
+            Me.utxtUserNo.Focus()
         Catch ex As Exception
             clsUtility.WriteToLogFile("GridDblClick(User)", ex.Message)
         End Try
@@ -317,7 +315,7 @@ Public Class frmUser
     Private Sub InsertMnuItm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InsertMnuItm.Click
         mode = clsGlobal.FormMode.Create
         ClearInsertText()
-        Dim blnSetFocus As Boolean = Me.utxtUserNo.Focus()
+        Me.utxtUserNo.Focus()
         Me.utxtUserNo.Appearance.BackColor = Color.Red
     End Sub
 
@@ -326,7 +324,6 @@ Public Class frmUser
 #Region "Edit Menu Item"
     Private Sub UpdateMnuItm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMnuItm.Click
         mode = clsGlobal.FormMode.Edit
-        Dim blnSetFocus As Boolean
         Try
             If Not Me.gridUserNav.ActiveRow Is Nothing Then
                 ClearInsertText()
@@ -338,7 +335,7 @@ Public Class frmUser
                 Else
                     Me.uchkIsActive.Checked = False
                 End If
-                blnSetFocus = Me.utxtUserNo.Focus()
+                Me.utxtUserNo.Focus()
             End If
         Catch ex As Exception
             clsUtility.WriteToLogFile("UpdtMnuItm(User)", ex.Message)
@@ -396,7 +393,6 @@ Public Class frmUser
 
 #Region "Actions on Grid's cell when pressing enter, space or delete"
     Private Sub gridUserNav_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles gridUserNav.KeyDown
-        Dim blnSetFocus As Boolean
         If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Space Then
             mode = clsGlobal.FormMode.Edit
             Try
@@ -411,7 +407,7 @@ Public Class frmUser
                     Else
                         Me.uchkIsActive.Checked = False
                     End If
-                    blnSetFocus = Me.utxtUserNo.Focus()
+                    Me.utxtUserNo.Focus()
                 End If
             Catch ex As Exception
                 clsUtility.WriteToLogFile("GridKeyPress(User)", ex.Message)

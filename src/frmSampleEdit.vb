@@ -269,7 +269,7 @@ Public Class frmSampleEdit
                            ByVal strProjID As String, ByVal blnIsActive As Boolean)
 
         Try
-            Dim ds As New DataSet("Sample")
+            Dim ds As DataSet
             ' Carriage returns are stripped from the barcode and it is trimmed, so a CR in the box
             ' is not passed into the search.
             ds = clsDatabaseFunctions.GetSampleWithRelationship(strSampleNo, strSampleName, strLoc, strProjID, dtStartDate, dtEndDate, _
@@ -333,26 +333,25 @@ Public Class frmSampleEdit
     End Sub
 
     Private Sub ubtnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnSave.Click
-        Dim ds As New DataSet
+        Dim ds As DataSet = Nothing
         Dim blnFlag As Boolean = True
         Dim blnLabelSaved As Boolean = False
         Dim objLoc As New clsLocation(Me.utxtSampleLocAA.Text, Me.utxtSampleLocTN.Text, _
                                           Me.utxtSampleLocRN.Text, Me.utxtSampleLocCN.Text, _
                                           Me.utxtSampleLocVN.Text)
-        ds = Nothing
 
         Try
             If ValidateInput() Then
-                Dim intParentNo As Integer
+                Dim intParentID As Integer
                 Dim strParentNo As String
                 ' With no parent selected, the database gets -1 and the label file gets an empty
                 ' parent column.
                 If cbxSampleParentNo.Value IsNot Nothing Then
-                    intParentNo = clsUtility.ConvertToInteger(cbxSampleParentNo.Value.ToString())
+                    intParentID = clsUtility.ConvertToInteger(cbxSampleParentNo.Value.ToString())
                     strParentNo = cbxSampleParentNo.Text
                 Else
                     ' -1 marks "no parent" here, while a loaded sample uses 0 for the same case.
-                    intParentNo = -1
+                    intParentID = -1
                     strParentNo = ""
                 End If
                 If mode = FormMode.Create Then
@@ -361,20 +360,18 @@ Public Class frmSampleEdit
                     If ds.Tables(0).Rows.Count = 0 Then 'create
                         If clsDatabaseFunctions.SampleInsert(utxtSampleNo.Text, utxtSampleName.Text, objLoc, _
                                                                  clsUtility.ConvertToInteger(cbxProjectName.Value.ToString()), _
-                                                                    intParentNo, _
+                                                                    intParentID, _
                                                                     utxtSampleBarcode.Text, _
                                                                     utxtSampleNotes.Text, _
                                                                     Today, _
                                                                     clsGlobal.g_CurrentUser.ID, Not uchkIsActive.Checked) Then
 
-                            ' The date passed is today at midnight, since the short date string
-                            ' has no time part.
                             blnLabelSaved = SaveSampleToFile(g_strLabelDataPath, utxtSampleNo.Text, utxtSampleName.Text, _
                                              strParentNo, objLoc, _
                                              cbxProjectName.Text, _
                                                                     utxtSampleBarcode.Text, _
                                                                     utxtSampleNotes.Text, _
-                                                                    CDate(Today.ToShortDateString()), g_CurrentUser.Name)
+                                                                    Today, g_CurrentUser.Name)
 
                             SetResultText("Saved")
                         Else
@@ -395,7 +392,7 @@ Public Class frmSampleEdit
                         If clsDatabaseFunctions.SampleUpdate(m_lngSampleID,
                                                              utxtSampleNo.Text, utxtSampleName.Text, objLoc, _
                                                                  clsUtility.ConvertToInteger(cbxProjectName.Value.ToString()), _
-                                                                    intParentNo, _
+                                                                    intParentID, _
                                                                     utxtSampleBarcode.Text, _
                                                                     utxtSampleNotes.Text, _
                                                                     Today, _
@@ -407,7 +404,7 @@ Public Class frmSampleEdit
                                                                     cbxProjectName.Text, _
                                                                     utxtSampleBarcode.Text, _
                                                                     utxtSampleNotes.Text, _
-                                                                    CDate(Today.ToShortDateString()), g_CurrentUser.Name)
+                                                                    Today, g_CurrentUser.Name)
 
                             SetResultText("Updated Sample")
                         Else
@@ -423,7 +420,7 @@ Public Class frmSampleEdit
                             If clsDatabaseFunctions.SampleUpdate(m_lngSampleID, _
                                                                  utxtSampleNo.Text, utxtSampleName.Text, objLoc, _
                                                                      clsUtility.ConvertToInteger(cbxProjectName.Value.ToString()), _
-                                                                        intParentNo, _
+                                                                        intParentID, _
                                                                         utxtSampleBarcode.Text, _
                                                                         utxtSampleNotes.Text, _
                                                                         Today, _
@@ -434,7 +431,7 @@ Public Class frmSampleEdit
                                                                         cbxProjectName.Text, _
                                                                         utxtSampleBarcode.Text, _
                                                                         utxtSampleNotes.Text, _
-                                                                        CDate(Today.ToShortDateString()), g_CurrentUser.Name)
+                                                                        Today, g_CurrentUser.Name)
 
                                 SetResultText("Updated Sample")
                             Else
@@ -539,25 +536,25 @@ Public Class frmSampleEdit
     ''' </summary>
     Private Sub utxtSampleLocAA_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles utxtSampleLocAA.TextChanged
         If utxtSampleLocAA.Text.Length = 2 Then
-            Dim b As Boolean = utxtSampleLocTN.Focus()
+            utxtSampleLocTN.Focus()
         End If
     End Sub
 
     Private Sub utxtSampleLocTN_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles utxtSampleLocTN.TextChanged
         If utxtSampleLocTN.Text.Length = 2 Then
-            Dim b As Boolean = utxtSampleLocRN.Focus()
+            utxtSampleLocRN.Focus()
         End If
     End Sub
 
     Private Sub utxtSampleLocRN_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles utxtSampleLocRN.TextChanged
         If utxtSampleLocRN.Text.Length = 2 Then
-            Dim b As Boolean = utxtSampleLocCN.Focus()
+            utxtSampleLocCN.Focus()
         End If
     End Sub
 
     Private Sub utxtSampleLocCN_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles utxtSampleLocCN.TextChanged
         If utxtSampleLocCN.Text.Length = 2 Then
-            Dim b As Boolean = utxtSampleLocVN.Focus()
+            utxtSampleLocVN.Focus()
         End If
     End Sub
 #End Region
@@ -694,9 +691,8 @@ Public Class frmSampleEdit
 
     Private Sub ubtnPrintLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnPrintLabel.Click
         clsUtility.GetLabelSoftwarePath()
-        Dim d As DialogResult = SelectLabelFormat()
         ' A label is only created when the format dialog returns OK.
-        If d = Windows.Forms.DialogResult.OK Then
+        If SelectLabelFormat() = Windows.Forms.DialogResult.OK Then
             clsUtility.CreateLabel()
         End If
     End Sub

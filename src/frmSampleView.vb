@@ -13,7 +13,7 @@ Public Class frmSampleView
     ''' Set by Enter in the barcode box and read by PopulateDG to tell a scanned search from a typed
     ''' one.
     ''' </summary>
-    Private m_blnScannerIsActive As Object = False
+    Private m_blnScannerIsActive As Boolean = False
 
     ''' <summary>
     ''' Parent form. Its window state is copied on load, and in Select mode it receives the picked
@@ -51,7 +51,7 @@ Public Class frmSampleView
     End Property
 #End Region
 
-#Region "PUBLICK METHODS"
+#Region "PUBLIC METHODS"
 
     Public Sub RunDefaultSearch()
         ' Passes no project and True for active, so the default list shows only active samples
@@ -108,7 +108,7 @@ Public Class frmSampleView
     End Sub
 
 
-#Region " METHODS/FUNTIONS "
+#Region " METHODS/FUNCTIONS "
 
     ''' <summary>
     ''' Binds the project filter combo. ProjectGetAll must return ProjectName and ProjectID columns,
@@ -134,8 +134,7 @@ Public Class frmSampleView
     ''' </summary>
     ''' <remarks>subName</remarks>
     Public Sub PopulateDG(ByVal strSampleNo As String, ByVal strSampleName As String, ByVal strLoc As String, ByVal dtStartDate As Date, ByVal dtEndDate As Date, ByVal strProjID As String, ByVal strBarcode As String, ByVal blnIsActive As Boolean)
-        Dim objData As System.Data.DataTable = Nothing
-        Dim dSet As New System.Data.DataSet("Sample")
+        Dim dSet As System.Data.DataSet
 
         ' Any failure is shown and logged, and the grid keeps whatever the failing step left in
         ' it.
@@ -452,7 +451,7 @@ Public Class frmSampleView
             udtpkSampleStartDate.Enabled = True
             udtpkSampleEndDate.Enabled = True
             ' Moves focus into the start date so it can be typed right away.
-            Dim blnFocus As Boolean = udtpkSampleStartDate.Focus()
+            udtpkSampleStartDate.Focus()
         Else
             udtpkSampleStartDate.Enabled = False
             udtpkSampleEndDate.Enabled = False
@@ -466,7 +465,7 @@ Public Class frmSampleView
 
     Private Sub gridUserNav_DoubleClickRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.DoubleClickRowEventArgs) Handles gridUserNav.DoubleClickRow
         Dim frm As frmSampleEdit
-        Dim clsSample As New clsSample
+        Dim objSample As New clsSample
         Dim sampleLoc As clsLocation
         ' In Select mode a double click hands the row's SampleNo to the parent edit form and
         ' closes.
@@ -485,32 +484,32 @@ Public Class frmSampleView
             ' unset. SampleID and ProjectID must hold numbers, because CLng and CInt of the empty
             ' text from DBNull throw.
             If Not e.Row.Cells("SampleParentID").Value Is DBNull.Value Then
-                clsSample.ParentID = CLng(e.Row.Cells("SampleParentID").Value)
+                objSample.ParentID = CLng(e.Row.Cells("SampleParentID").Value)
             End If
 
             ' The same row-to-clsSample copy appears in UpdateMnuItm_Click,
             ' uexplerRightMenu_ItemClick and gridUserNav_KeyDown, so a column change needs all
             ' four.
-            clsSample.ID = CLng(e.Row.Cells("SampleID").Value.ToString)
-            clsSample.No = e.Row.Cells("SampleNo").Value.ToString
-            clsSample.Name = e.Row.Cells("SampleName").Value.ToString
-            clsSample.ProjID = CInt(e.Row.Cells("ProjectID").Value.ToString)
-            clsSample.ProjName = e.Row.Cells("ProjectName").Value.ToString
-            clsSample.Barcode = e.Row.Cells("SampleBarCode").Value.ToString
-            clsSample.Notes = e.Row.Cells("SampleNotes").Value.ToString
+            objSample.ID = CLng(e.Row.Cells("SampleID").Value.ToString)
+            objSample.No = e.Row.Cells("SampleNo").Value.ToString
+            objSample.Name = e.Row.Cells("SampleName").Value.ToString
+            objSample.ProjID = CInt(e.Row.Cells("ProjectID").Value.ToString)
+            objSample.ProjName = e.Row.Cells("ProjectName").Value.ToString
+            objSample.Barcode = e.Row.Cells("SampleBarCode").Value.ToString
+            objSample.Notes = e.Row.Cells("SampleNotes").Value.ToString
             ' CBool reads the text form, True or False, of IsActive.
-            clsSample.IsActive = CBool(e.Row.Cells("IsActive").Value.ToString)
+            objSample.IsActive = CBool(e.Row.Cells("IsActive").Value.ToString)
 
             sampleLoc = GetSampleLocation(e.Row.Cells("SampleLocation").Value.ToString)
             If Not sampleLoc Is Nothing Then
-                clsSample.AA = sampleLoc.AA
-                clsSample.TN = sampleLoc.TN
-                clsSample.RN = sampleLoc.RN
-                clsSample.CN = sampleLoc.CN
-                clsSample.VN = sampleLoc.VN
+                objSample.AA = sampleLoc.AA
+                objSample.TN = sampleLoc.TN
+                objSample.RN = sampleLoc.RN
+                objSample.CN = sampleLoc.CN
+                objSample.VN = sampleLoc.VN
             End If
 
-            frm = New frmSampleEdit(clsSample, Me)
+            frm = New frmSampleEdit(objSample, Me)
             frm.Show()
 
         End If
@@ -526,39 +525,39 @@ Public Class frmSampleView
     Private Sub UpdateMnuItm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMnuItm.Click
         'check for grid rows
         Dim frm As frmSampleEdit
-        Dim clsSample As clsSample
+        Dim objSample As clsSample
         Dim sampleLoc As clsLocation
         If Not Me.gridUserNav.ActiveRow Is Nothing Then
 
-            clsSample = New clsSample
+            objSample = New clsSample
 
 
             If Not Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value Is DBNull.Value Then
-                clsSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
+                objSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
             End If
 
-            clsSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
-            clsSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
-            clsSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
-            clsSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
-            clsSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
-            clsSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
-            clsSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
-            clsSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
+            objSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
+            objSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
+            objSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
+            objSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
+            objSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
+            objSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
+            objSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
+            objSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
 
             sampleLoc = GetSampleLocation(Me.gridUserNav.ActiveRow.Cells("SampleLocation").Value.ToString)
             If Not sampleLoc Is Nothing Then
-                clsSample.AA = sampleLoc.AA
-                clsSample.TN = sampleLoc.TN
-                clsSample.RN = sampleLoc.RN
-                clsSample.CN = sampleLoc.CN
-                clsSample.VN = sampleLoc.VN
+                objSample.AA = sampleLoc.AA
+                objSample.TN = sampleLoc.TN
+                objSample.RN = sampleLoc.RN
+                objSample.CN = sampleLoc.CN
+                objSample.VN = sampleLoc.VN
             End If
 
-            frm = New frmSampleEdit(clsSample, Me)
+            frm = New frmSampleEdit(objSample, Me)
             frm.Show()
         Else
-            Dim blnFocus As Boolean = utxtSearchSampleNo.Focus()
+            utxtSearchSampleNo.Focus()
         End If
     End Sub
 
@@ -594,38 +593,38 @@ Public Class frmSampleView
         ' Each location box holds two characters (MaxLength 2). A full box moves focus on from AA
         ' to TN, RN, CN, then VN.
         If utxtSearchSampleLocAA.Text.Length = 2 Then
-            Dim blnFocus As Boolean = utxtSearchSampleLocTN.Focus()
+            utxtSearchSampleLocTN.Focus()
         End If
     End Sub
 
     Private Sub utxtSearchSampleLocTN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles utxtSearchSampleLocTN.TextChanged
         If utxtSearchSampleLocTN.Text.Length = 2 Then
-            Dim blnFocus As Boolean = utxtSearchSampleLocRN.Focus()
+            utxtSearchSampleLocRN.Focus()
         End If
     End Sub
 
     Private Sub utxtSearchSampleLocRN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles utxtSearchSampleLocRN.TextChanged
         If utxtSearchSampleLocRN.Text.Length = 2 Then
-            Dim blnFocus As Boolean = utxtSearchSampleLocCN.Focus()
+            utxtSearchSampleLocCN.Focus()
         End If
     End Sub
 
     Private Sub utxtSearchSampleLocCN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles utxtSearchSampleLocCN.TextChanged
         If utxtSearchSampleLocCN.Text.Length = 2 Then
-            Dim blnFocus As Boolean = utxtSearchSampleLocVN.Focus()
+            utxtSearchSampleLocVN.Focus()
         End If
     End Sub
 
     Private Sub btnSearchProject_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearchProject.Click
         ' Show Project Form  (Select mode, modal)
-        Dim frmProject As New frmProject(clsGlobal.FormMode.Select, Me)
-        frmProject.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
-        frmProject.MaximizeBox = False
-        frmProject.WindowState = FormWindowState.Normal
-        frmProject.Text = "Project - Select Only Mode"
+        Dim frm As New frmProject(clsGlobal.FormMode.Select, Me)
+        frm.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D
+        frm.MaximizeBox = False
+        frm.WindowState = FormWindowState.Normal
+        frm.Text = "Project - Select Only Mode"
         ' Modal project picker in Select mode, with this form passed as its owner argument.
-        frmProject.ShowDialog()
-        frmProject.Dispose()
+        frm.ShowDialog()
+        frm.Dispose()
     End Sub
 
     Private Sub SelectMnuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectMnuItem.Click
@@ -651,35 +650,35 @@ Public Class frmSampleView
 
                 Case "Update"
                     If Not Me.gridUserNav.ActiveRow Is Nothing Then
-                        Dim clsSample As New clsSample
+                        Dim objSample As New clsSample
                         Dim frm As frmSampleEdit
                         Dim sampleLoc As clsLocation
                         If Not Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value Is DBNull.Value Then
-                            clsSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
+                            objSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
                         End If
 
-                        clsSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
-                        clsSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
-                        clsSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
-                        clsSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
-                        clsSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
-                        clsSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
-                        clsSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
-                        clsSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
+                        objSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
+                        objSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
+                        objSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
+                        objSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
+                        objSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
+                        objSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
+                        objSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
+                        objSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
 
                         sampleLoc = GetSampleLocation(Me.gridUserNav.ActiveRow.Cells("SampleLocation").Value.ToString)
                         If Not sampleLoc Is Nothing Then
-                            clsSample.AA = sampleLoc.AA
-                            clsSample.TN = sampleLoc.TN
-                            clsSample.RN = sampleLoc.RN
-                            clsSample.CN = sampleLoc.CN
-                            clsSample.VN = sampleLoc.VN
+                            objSample.AA = sampleLoc.AA
+                            objSample.TN = sampleLoc.TN
+                            objSample.RN = sampleLoc.RN
+                            objSample.CN = sampleLoc.CN
+                            objSample.VN = sampleLoc.VN
                         End If
 
-                        frm = New frmSampleEdit(clsSample, Me)
+                        frm = New frmSampleEdit(objSample, Me)
                         frm.Show()
                     Else
-                        Dim blnFocus As Boolean = utxtSearchSampleNo.Focus()
+                        utxtSearchSampleNo.Focus()
                     End If
 
                 Case "Delete"
@@ -752,7 +751,7 @@ Public Class frmSampleView
                 ' Enter or Space opens the active row for editing, as a double click does.
                 If e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Space Then
 
-                    Dim clsSample As New clsSample
+                    Dim objSample As New clsSample
                     Dim sampleLoc As clsLocation
                     If Mode = clsGlobal.FormMode.Select Then
                         If Not Me.gridUserNav.ActiveRow.Cells("SampleNo").Value Is Nothing Then
@@ -765,29 +764,29 @@ Public Class frmSampleView
 
                     Else
                         If Not Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value Is DBNull.Value Then
-                            clsSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
+                            objSample.ParentID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleParentID").Value)
                         End If
 
-                        clsSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
-                        clsSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
-                        clsSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
-                        clsSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
-                        clsSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
-                        clsSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
-                        clsSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
-                        clsSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
+                        objSample.ID = CLng(Me.gridUserNav.ActiveRow.Cells("SampleID").Value.ToString)
+                        objSample.No = Me.gridUserNav.ActiveRow.Cells("SampleNo").Value.ToString
+                        objSample.Name = Me.gridUserNav.ActiveRow.Cells("SampleName").Value.ToString
+                        objSample.ProjID = CInt(Me.gridUserNav.ActiveRow.Cells("ProjectID").Value.ToString)
+                        objSample.ProjName = Me.gridUserNav.ActiveRow.Cells("ProjectName").Value.ToString
+                        objSample.Barcode = Me.gridUserNav.ActiveRow.Cells("SampleBarCode").Value.ToString
+                        objSample.Notes = Me.gridUserNav.ActiveRow.Cells("SampleNotes").Value.ToString
+                        objSample.IsActive = CBool(Me.gridUserNav.ActiveRow.Cells("IsActive").Value.ToString)
 
                         sampleLoc = GetSampleLocation(Me.gridUserNav.ActiveRow.Cells("SampleLocation").Value.ToString)
                         If Not sampleLoc Is Nothing Then
-                            clsSample.AA = sampleLoc.AA
-                            clsSample.TN = sampleLoc.TN
-                            clsSample.RN = sampleLoc.RN
-                            clsSample.CN = sampleLoc.CN
-                            clsSample.VN = sampleLoc.VN
+                            objSample.AA = sampleLoc.AA
+                            objSample.TN = sampleLoc.TN
+                            objSample.RN = sampleLoc.RN
+                            objSample.CN = sampleLoc.CN
+                            objSample.VN = sampleLoc.VN
                         End If
 
 
-                        Dim frm As New frmSampleEdit(clsSample, Me)
+                        Dim frm As New frmSampleEdit(objSample, Me)
                         frm.Show()
 
                     End If

@@ -59,9 +59,9 @@ Public Class clsDatabaseFunctions
         Dim result As Boolean = True
         Dim userCollection As UserCollection = New UserCollection
         userCollection.Fill()
-        Dim k As User = userCollection.FindByUserID(intUserID)
+        Dim o As User = userCollection.FindByUserID(intUserID)
         Try
-            k.Delete()
+            o.Delete()
         Catch expt As Exception
             result = False
             clsUtility.WriteToLogFile("UserDelete", expt.Message)
@@ -443,9 +443,9 @@ Public Class clsDatabaseFunctions
         Dim result As Boolean = True
         Dim sampleCollection As SampleCollection = New SampleCollection
         sampleCollection.Fill()
-        Dim k As Sample = sampleCollection.FindBySampleID(lngId)
+        Dim s As Sample = sampleCollection.FindBySampleID(lngId)
         Try
-            k.Delete()
+            s.Delete()
         Catch expt As Exception
             result = False
             clsUtility.WriteToLogFile("SampleDelete", expt.Message)

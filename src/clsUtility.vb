@@ -99,7 +99,6 @@ Public Class clsUtility
         Dim fs As FileStream = Nothing
 
         Dim strFileName As String
-        Dim lw_raw As StreamWriter = Nothing
 
         Dim lw As StreamWriter = Nothing
         Try
@@ -109,8 +108,6 @@ Public Class clsUtility
             ' Opening with OpenOrCreate creates the day's file if it is missing before the append
             ' pass below.
             fs_raw = New FileStream(strFileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
-            lw_raw = New StreamWriter(fs_raw)
-            lw_raw.Close()
             fs_raw.Close()
 
             fs = New FileStream(strFileName, FileMode.Append, FileAccess.Write)
@@ -134,7 +131,6 @@ Public Class clsUtility
         Dim fs As FileStream = Nothing
 
         Dim strFileName As String
-        Dim lw_raw As StreamWriter = Nothing
 
         Dim lw As StreamWriter = Nothing
         Try
@@ -142,8 +138,6 @@ Public Class clsUtility
             ' line; keep the two in step.
             strFileName = Application.StartupPath & "\Log_" & Format(Today, "dd-MM-yy").ToString() & ".txt"
             fs_raw = New FileStream(strFileName, FileMode.OpenOrCreate, FileAccess.ReadWrite)
-            lw_raw = New StreamWriter(fs_raw)
-            lw_raw.Close()
             fs_raw.Close()
 
             fs = New FileStream(strFileName, FileMode.Append, FileAccess.Write)
@@ -171,18 +165,17 @@ Public Class clsUtility
     End Function
 
     Public Shared Sub CreateLabel()
-        Dim RtnValue
-        Dim rr
+        Dim strCommand As String
         Dim wsh
         Try
             wsh = CreateObject("WScript.Shell")
 
             ' Quoted executable path followed by /F= and the quoted label format path, then /P and
             ' /X.
-            rr = """" & clsGlobal.g_strBarTenderPath & """/F=""" & clsGlobal.g_strLabelFormatPath & """ /P /X"
+            strCommand = """" & clsGlobal.g_strBarTenderPath & """/F=""" & clsGlobal.g_strLabelFormatPath & """ /P /X"
             ' Late-bound shell Run starts the process minimized without taking focus and returns
             ' without waiting for it to finish.
-            RtnValue = wsh.Run(rr, AppWinStyle.MinimizedNoFocus)
+            wsh.Run(strCommand, AppWinStyle.MinimizedNoFocus)
         Catch ex As Exception
             WriteToLogFile("Create Label", ex.Message)
         End Try

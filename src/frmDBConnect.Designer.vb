@@ -28,7 +28,7 @@ Partial Class frmDBConnect
         Me.cbxDBName = New System.Windows.Forms.ComboBox()
         Me.utxtPassword = New Infragistics.Win.UltraWinEditors.UltraTextEditor()
         Me.utxtUserName = New Infragistics.Win.UltraWinEditors.UltraTextEditor()
-        Me.UltraButton2 = New Infragistics.Win.Misc.UltraButton()
+        Me.ubtnSave = New Infragistics.Win.Misc.UltraButton()
         Me.btnExit = New Infragistics.Win.Misc.UltraButton()
         Me.UltraLabel4 = New Infragistics.Win.Misc.UltraLabel()
         Me.UltraLabel3 = New Infragistics.Win.Misc.UltraLabel()
@@ -45,7 +45,7 @@ Partial Class frmDBConnect
         Me.Panel1.Controls.Add(Me.cbxDBName)
         Me.Panel1.Controls.Add(Me.utxtPassword)
         Me.Panel1.Controls.Add(Me.utxtUserName)
-        Me.Panel1.Controls.Add(Me.UltraButton2)
+        Me.Panel1.Controls.Add(Me.ubtnSave)
         Me.Panel1.Controls.Add(Me.btnExit)
         Me.Panel1.Controls.Add(Me.UltraLabel4)
         Me.Panel1.Controls.Add(Me.UltraLabel3)
@@ -89,13 +89,13 @@ Partial Class frmDBConnect
         Me.utxtUserName.Size = New System.Drawing.Size(288, 21)
         Me.utxtUserName.TabIndex = 7
         '
-        'UltraButton2
+        'ubtnSave
         '
-        Me.UltraButton2.Location = New System.Drawing.Point(221, 174)
-        Me.UltraButton2.Name = "UltraButton2"
-        Me.UltraButton2.Size = New System.Drawing.Size(98, 32)
-        Me.UltraButton2.TabIndex = 9
-        Me.UltraButton2.Text = "Save"
+        Me.ubtnSave.Location = New System.Drawing.Point(221, 174)
+        Me.ubtnSave.Name = "ubtnSave"
+        Me.ubtnSave.Size = New System.Drawing.Size(98, 32)
+        Me.ubtnSave.TabIndex = 9
+        Me.ubtnSave.Text = "Save"
         '
         'btnExit
         '
@@ -144,7 +144,7 @@ Partial Class frmDBConnect
         '
         'frmDBConnect
         '
-        Me.AcceptButton = Me.UltraButton2
+        Me.AcceptButton = Me.ubtnSave
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.btnExit
@@ -169,7 +169,7 @@ Partial Class frmDBConnect
     Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
     Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
-    Friend WithEvents UltraButton2 As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ubtnSave As Infragistics.Win.Misc.UltraButton
     Friend WithEvents utxtPassword As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents utxtUserName As Infragistics.Win.UltraWinEditors.UltraTextEditor
     Friend WithEvents cbxServerName As System.Windows.Forms.ComboBox

@@ -34,15 +34,13 @@ Public Class frmDBConnect
 
     'Test the database connection
     Private Function TestDBConnection() As Boolean
-        Dim ds As DataSet
-
         Try
 
             'Read from application configuration file
             If clsAppconfigSettings.ReadSetting("ConnectionString") Is Nothing Then
                 Return False
             Else
-                ds = clsDatabaseFunctions.UserGetByNo("1", False)
+                clsDatabaseFunctions.UserGetByNo("1", False)
 
             End If
             clsGlobal.g_strConn = clsAppconfigSettings.ReadSetting("ConnectionString")
@@ -91,8 +89,8 @@ Public Class frmDBConnect
 
     End Sub
 
-    Private Sub UltraButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles UltraButton2.Click
-        Dim SqlConnection As String
+    Private Sub ubtnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ubtnSave.Click
+        Dim strConnection As String
         Dim strServer As String
         Dim strDatabase As String
         Dim strUser As String
@@ -128,10 +126,10 @@ Public Class frmDBConnect
                 builder.PersistSecurityInfo = True
                 builder.UserID = strUser
                 builder.Password = strPassword
-                SqlConnection = builder.ConnectionString
+                strConnection = builder.ConnectionString
 
                 'Insert into Appconfig file
-                clsAppconfigSettings.WriteSetting("ConnectionString", SqlConnection)
+                clsAppconfigSettings.WriteSetting("ConnectionString", strConnection)
 
                 Me.DialogResult = Windows.Forms.DialogResult.Retry
 

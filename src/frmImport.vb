@@ -12,7 +12,7 @@ Public Class frmImport
     Private DtSetSample As DataSet = Nothing
     Private frmParent As Form
 #Region "New"
-    'Parallized Constructor
+    'Parameterized Constructor
     Public Sub New(ByRef frm As Form)
         Me.InitializeComponent()
         Me.frmParent = frm
@@ -96,7 +96,7 @@ Public Class frmImport
         Dim ds As DataSet = Nothing
         Dim projectId As String = ""
         Dim userId As String = ""
-        Dim sampleId As Integer = 0
+        Dim parentId As Integer = 0
 
         Try
 
@@ -110,7 +110,7 @@ Public Class frmImport
             For I = 0 To Me.DtSetSample.Tables(0).Rows.Count - 1
                 projectId = ""
                 userId = ""
-                sampleId = 0
+                parentId = 0
                 ds = clsDatabaseFunctions.ProjectGetDataSetByName(Me.DtSetSample.Tables(0).Rows(I)("Project Name").ToString())
                 If ds IsNot Nothing Then
                     ' Only the first matching row is used. If nothing matches, projectId stays
@@ -123,12 +123,12 @@ Public Class frmImport
                     If ds.Tables(0).Rows.Count > 0 Then userId = ds.Tables(0).Rows(0)("UserID").ToString()
                 End If
 
-                ' An empty Parent No skips the lookup and sampleId stays 0. A Parent No with no
+                ' An empty Parent No skips the lookup and parentId stays 0. A Parent No with no
                 ' match also leaves it 0.
                 If Me.DtSetSample.Tables(0).Rows(I)("Parent No").ToString().Length > 0 Then
                     ds = clsDatabaseFunctions.SampleSearchExactByNo(Me.DtSetSample.Tables(0).Rows(I)("Parent No").ToString())
                     If ds IsNot Nothing Then
-                        If ds.Tables(0).Rows.Count > 0 Then sampleId = clsUtility.ConvertToInteger(ds.Tables(0).Rows(0)("SampleID").ToString())
+                        If ds.Tables(0).Rows.Count > 0 Then parentId = clsUtility.ConvertToInteger(ds.Tables(0).Rows(0)("SampleID").ToString())
                     End If
                 End If
                 If Me.DtSetSample.Tables(0).Rows(I)("Sample IsActive").ToString().ToLower.Equals("true") Then
@@ -138,7 +138,7 @@ Public Class frmImport
                 End If
                 ' A row whose insert fails makes the result False; the later rows are still
                 ' inserted (And, not AndAlso, so each row's insert runs).
-                bResult = bResult And clsDatabaseFunctions.SampleInsert(Me.DtSetSample.Tables(0).Rows(I)("Sample No").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Sample Name").ToString, Me.DtSetSample.Tables(0).Rows(I)("Location").ToString, clsUtility.ConvertToInteger(projectId), sampleId, Me.DtSetSample.Tables(0).Rows(I)("Barcode").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Notes").ToString(), CDate(Me.DtSetSample.Tables(0).Rows(I)("Date").ToString()), clsUtility.ConvertToInteger(userId), bIsActive)
+                bResult = bResult And clsDatabaseFunctions.SampleInsert(Me.DtSetSample.Tables(0).Rows(I)("Sample No").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Sample Name").ToString, Me.DtSetSample.Tables(0).Rows(I)("Location").ToString, clsUtility.ConvertToInteger(projectId), parentId, Me.DtSetSample.Tables(0).Rows(I)("Barcode").ToString(), Me.DtSetSample.Tables(0).Rows(I)("Notes").ToString(), CDate(Me.DtSetSample.Tables(0).Rows(I)("Date").ToString()), clsUtility.ConvertToInteger(userId), bIsActive)
             Next I
         Catch ex As Exception
             clsUtility.WriteToLogFile("ImportSampleToDB", ex.Message)
@@ -150,12 +150,11 @@ Public Class frmImport
 
 #Region "Events"
     'Select File Users
-    Private Sub ubtnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnBrowseUsers.Click
+    Private Sub ubtnBrowseUsers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ubtnBrowseUsers.Click
         Dim strmImportFile As Stream = Nothing
         Dim OFD As New OpenFileDialog()
 
         Try
-            OFD = New OpenFileDialog()
 
             OFD.Filter = "Excel Format files (*.xls)|*.xls"
             OFD.FilterIndex = 1
@@ -191,7 +190,6 @@ Public Class frmImport
         Dim OFD As New OpenFileDialog()
 
         Try
-            OFD = New OpenFileDialog()
 
             OFD.Filter = "Excel Format files (*.xls)|*.xls"
             OFD.FilterIndex = 1
@@ -225,7 +223,6 @@ Public Class frmImport
         Dim OFD As New OpenFileDialog()
 
         Try
-            OFD = New OpenFileDialog()
 
             OFD.Filter = "Excel Format files (*.xls)|*.xls"
             OFD.FilterIndex = 1

@@ -37,10 +37,10 @@ Public Class frmMain
             frm.WindowState = FormWindowState.Maximized
 
             'Resize the gridUserNav control and  Gridnavigation control that is part of child form. 
-            Dim objChildForm = frm.GetType
+            Dim objChildFormType = frm.GetType
 
             'Resize the gridUserNav control and  Gridnavigation control that is part of frmSampleView. 
-            If objChildForm Is frmSampleView.GetType Then
+            If objChildFormType Is frmSampleView.GetType Then
 
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmSampleView).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmSampleView).ugrpbxSearchSample.Height - DirectCast(frm, frmSampleView).uchkSelectAll.Height - 125)
@@ -53,7 +53,7 @@ Public Class frmMain
                 DirectCast(frm, frmSampleView).ugridNav.Location = New Point(DirectCast(frm, frmSampleView).gridUserNav.Location.X, DirectCast(frm, frmSampleView).gridUserNav.Location.Y + DirectCast(frm, frmSampleView).gridUserNav.Height + 5)
 
                 'Resize the gridUserNav control and  Gridnavigation control that is part of frmProject
-            ElseIf objChildForm Is frmProject.GetType Then
+            ElseIf objChildFormType Is frmProject.GetType Then
 
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmProject).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmProject).ugrpbxSearchProject.Height - 120)
@@ -63,7 +63,7 @@ Public Class frmMain
                 DirectCast(frm, frmProject).ugridNav.Location = New Point(DirectCast(frm, frmProject).gridUserNav.Location.X, DirectCast(frm, frmProject).gridUserNav.Location.Y + DirectCast(frm, frmProject).gridUserNav.Height + 5)
                 'Resize the gridUserNav control and  Gridnavigation control that is part of frmUser
 
-            ElseIf objChildForm Is frmUser.GetType Then
+            ElseIf objChildFormType Is frmUser.GetType Then
 
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmUser).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmUser).ugrpbxSearchUser.Height - 120)
@@ -72,7 +72,7 @@ Public Class frmMain
                 'Reset Location for Gridnavigation control
                 DirectCast(frm, frmUser).ugridNav.Location = New Point(DirectCast(frm, frmUser).gridUserNav.Location.X, DirectCast(frm, frmUser).gridUserNav.Location.Y + DirectCast(frm, frmUser).gridUserNav.Height + 5)
 
-            ElseIf objChildForm Is frmImport.GetType Then
+            ElseIf objChildFormType Is frmImport.GetType Then
                 ' Only the samples grid is resized here. Its height is the window height minus
                 ' both other import grids minus 265; for example 738 - 150 - 150 - 265 = 173.
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmImport).gridImportSamples.Size.Width, Me.Size.Height - DirectCast(frm, frmImport).gridImportUsers.Height - DirectCast(frm, frmImport).gridImportProjects.Height - 265)
@@ -85,10 +85,10 @@ Public Class frmMain
             frm.WindowState = FormWindowState.Normal
 
             'Resize the gridUserNav control and  Gridnavigation control that is part of child form. 
-            Dim objChildForm = frm.GetType()
+            Dim objChildFormType = frm.GetType()
 
             'Resize the gridUserNav control and  Gridnavigation control that is part of frmSampleView. 
-            If objChildForm Is frmSampleView.GetType() Then
+            If objChildFormType Is frmSampleView.GetType() Then
 
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmSampleView).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmSampleView).ugrpbxSearchSample.Height - DirectCast(frm, frmSampleView).uchkSelectAll.Height - 125)
@@ -98,7 +98,7 @@ Public Class frmMain
                 DirectCast(frm, frmSampleView).ugridNav.Location = New Point(DirectCast(frm, frmSampleView).gridUserNav.Location.X, DirectCast(frm, frmSampleView).gridUserNav.Location.Y + DirectCast(frm, frmSampleView).gridUserNav.Height + 5)
 
                 'Resize the gridUserNav control and  Gridnavigation control that is part of frmProject
-            ElseIf objChildForm Is frmProject.GetType Then
+            ElseIf objChildFormType Is frmProject.GetType Then
                 
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmProject).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmProject).ugrpbxSearchProject.Height - 120)
@@ -108,7 +108,7 @@ Public Class frmMain
                 DirectCast(frm, frmProject).ugridNav.Location = New Point(DirectCast(frm, frmProject).gridUserNav.Location.X, DirectCast(frm, frmProject).gridUserNav.Location.Y + DirectCast(frm, frmProject).gridUserNav.Height + 5)
 
                 'Resize the gridUserNav control and  Gridnavigation control that is part of frmUser
-            ElseIf objChildForm Is frmUser.GetType Then
+            ElseIf objChildFormType Is frmUser.GetType Then
                 'Resizing GridUserNav  Control 
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmUser).gridUserNav.Size.Width, Me.Size.Height - DirectCast(frm, frmUser).ugrpbxSearchUser.Height - 120)
                 DirectCast(frm, frmUser).gridUserNav.Size = gridSize
@@ -116,7 +116,7 @@ Public Class frmMain
                 'Reset Location for Gridnavigation control
                 DirectCast(frm, frmUser).ugridNav.Location = New Point(DirectCast(frm, frmUser).gridUserNav.Location.X, DirectCast(frm, frmUser).gridUserNav.Location.Y + DirectCast(frm, frmUser).gridUserNav.Height + 5)
 
-            ElseIf objChildForm Is frmImport.GetType Then
+            ElseIf objChildFormType Is frmImport.GetType Then
                 Dim gridSize As New Drawing.Size(DirectCast(frm, frmImport).gridImportSamples.Size.Width, Me.Size.Height - DirectCast(frm, frmImport).gridImportUsers.Height - DirectCast(frm, frmImport).gridImportProjects.Height - 265)
                 DirectCast(frm, frmImport).gridImportSamples.Size = gridSize
             End If

@@ -90,8 +90,8 @@ Public Class frmReportViewer
                         dsPrintList.Tables(0).TableName = "Sample"
                         dsPrintList.DataSetName = "Sample"
                     Else
-                        txtPeriodFrom.Text = Format(Convert.ToDateTime(m_dtSampleStartDate), "dd-MMM-yyyy")
-                        txtPeriodTo.Text = Format(Convert.ToDateTime(m_dtSampleEndDate), "dd-MMM-yyyy")
+                        txtPeriodFrom.Text = Format(m_dtSampleStartDate, "dd-MMM-yyyy")
+                        txtPeriodTo.Text = Format(m_dtSampleEndDate, "dd-MMM-yyyy")
                         dsPrintList = New vwSampleDataSet
                         Dim datLocation As New vwSampleDataAdapter
                         ' Both bounds are widened to whole days so the end day is inclusive. For

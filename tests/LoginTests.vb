@@ -18,11 +18,11 @@ Public Class LoginTests
             Check(frm.cbxDBName.Items.Contains("SampleTrackingSystem"), "catalog listed")
             frm.cbxDBName.Text = "SampleTrackingSystem"
             frm.utxtPassword.Text = "secret"
-            frm.UltraButton2.PerformClick()
+            frm.ubtnSave.PerformClick()
             Check(Messages.Single().Contains("Please enter your login name."), "empty login name: " & Messages.Single())
             Check(clsAppconfigSettings.ReadSetting("ConnectionString") Is Nothing, "nothing saved yet")
             frm.utxtUserName.Text = "sa"
-            frm.UltraButton2.PerformClick()
+            frm.ubtnSave.PerformClick()
             Equal(DialogResult.Retry, frm.DialogResult, "result")
             Check(New frmDBConnect().IsConnectionOk, "the saved connection is accepted")
         Finally

@@ -462,22 +462,24 @@ Namespace Infragistics.Win.UltraWinGrid
             SyncView()
         End Sub
 
-        ''' <summary>Shows the grid's own selection and active row on the DataGridView.</summary>
+        ''' <summary>Shows the grid's own selection and active row on the DataGridView. The active row goes
+        ''' first, since the DataGridView selects the row of its current cell, and the selection is then set anew.</summary>
         Private Sub SyncView()
             If View Is Nothing OrElse m_view.Rows.Count <> View.Count Then Exit Sub
+            Dim wasUpdating = m_updating
             m_updating = True
             Try
-                m_view.ClearSelection()
-                For Each i In SelectedIndexes
-                    m_view.Rows(i).Selected = True
-                Next
                 If m_activeIndex >= 0 Then
                     Dim col = m_view.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(c) c.Visible)
                     If col IsNot Nothing Then m_view.CurrentCell = m_view.Rows(m_activeIndex).Cells(col.Index)
                 End If
+                m_view.ClearSelection()
+                For Each i In SelectedIndexes
+                    m_view.Rows(i).Selected = True
+                Next
             Catch
             Finally
-                m_updating = False
+                m_updating = wasUpdating
             End Try
         End Sub
 
